@@ -16,7 +16,7 @@ Friend Class OPMapper
         Dim maxPaymentDate As Date
 
         For Each StatementItem In statement.Items
-            If StatementItem.Type = StatementItemType.OpenItem Then
+            If StatementItem.Type = StatementItemAmountTypes.OpenItemAmount Then
                 ' Statement items without an open item number are skipped and do not count toward
                 ' the rate.
                 If StatementItem.OpenItemNumber.Length > 0 Then

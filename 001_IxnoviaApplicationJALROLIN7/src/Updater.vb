@@ -115,7 +115,7 @@ Friend Class Updater
         ' Only top-level files are copied; subfolders, including the backup folder, are skipped.
         files = Directory.GetFiles(_Converter.DataPath)
         For Each fileName As String In files
-            Dim actFile As FileInfo = New FileInfo(fileName)
+            Dim actFile As IO.FileInfo = New IO.FileInfo(fileName)
             Dim backUpFileName As String = backUpDirectoryName & "\" & actFile.Name
             File.Copy(fileName, backUpFileName)
         Next
@@ -132,7 +132,7 @@ Friend Class Updater
     Private Sub RestoreBackupData(ByVal backupDirectoryName As String)
         Dim files() As String = Directory.GetFiles(backupDirectoryName)
         For Each backUpFile As String In files
-            Dim actFile As New FileInfo(backUpFile)
+            Dim actFile As New IO.FileInfo(backUpFile)
             Dim dataBaseFileName As String = _Converter.DataPath + "\" + actFile.Name
             If File.Exists(dataBaseFileName) Then
                 File.Delete(dataBaseFileName)

@@ -232,7 +232,7 @@ Friend Class frmMandateSettings
 
                 Dim ctrl As Control = DirectCast(sender, Control)
 
-                Dim rValue As Ixnovia.[Base].Classes.ReturnValue = Me._MandateSettings.Validate(ctrl, Me._ErrorProvider, True)
+                Dim rValue As Base.ValidateResult = Me._MandateSettings.Validate(ctrl, Me._ErrorProvider, True)
 
                 ' Any MessageID other than -1 counts as a failed field.
                 If (rValue.MessageID <> -1) Then
