@@ -51,11 +51,11 @@ Public Class MTAWriter
             Throw New ArgumentException("Monat für den Beginn des Wirtschaftsjahres liegt außerhalb des zulässigen Bereiches.")
         End If
 
-        Call Validate_BookingKeyEncodings()
-
         Me._MandateNo = MandanteNo
         Me._FiscalYearBeginMonth = FiscalYearBeginMonth
         Me._BookingKeyEncodings = BookingKeyEncodings
+
+        Call Validate_BookingKeyEncodings()
     End Sub
 
     ''' <summary>
