@@ -84,15 +84,28 @@ Public Class SettingsTests
         Assert.Equal(-1, check("SQLServerPort", "0"))
     End Sub
 
+    ''' <summary>
+    ''' Fills the general settings dialog as a user does and leaves it with OK or Cancel.
+    ''' </summary>
+    Private Shared Sub UseDialog(settings As GeneralSettings, user As String, ok As Boolean)
+        Using dialog As New frmGeneralSettings(settings)
+            AddHandler dialog.Shown, Sub()
+                                         dialog.txtSQLUserName.Text = user
+                                         dialog.txtSQLPassword.Text = "geheim"
+                                         dialog.txtSQLServerName.Text = "127.0.0.1"
+                                         dialog.txtSQLServerDatabaseName.Text = "Akte"
+                                         If ok Then dialog.OK_Button.PerformClick()
+                                         If dialog.Visible Then dialog.Cancel_Button.PerformClick()
+                                     End Sub
+            dialog.ShowDialog()
+        End Using
+    End Sub
+
     <Fact>
-    Public Sub CredentialsAreStoredEncryptedAndReadBack()
+    Public Sub DialogKeepsOnOkRevertsOnCancelAndStoresCredentialsEncrypted()
         Dim b As Base = StartBase()
-        With b.GeneralSettings
-            .DecryptCredentials()
-            .GeneralSettingsRow.SQLUserName = "buchhaltung"
-            .GeneralSettingsRow.SQLPassword = "geheim"
-            .EncryptCredentials()
-        End With
+        UseDialog(b.GeneralSettings, "buchhaltung", True)
+        UseDialog(b.GeneralSettings, "anders", False)
         b.Save(False, True)
         b.Dispose()
 
@@ -103,6 +116,7 @@ Public Class SettingsTests
         again.DecryptCredentials()
         Assert.Equal("buchhaltung", again.GeneralSettingsRow.SQLUserName)
         Assert.Equal("geheim", again.GeneralSettingsRow.SQLPassword)
+        Assert.Equal("Akte", again.GeneralSettingsRow.SQLServerDatabaseName)
     End Sub
 
 End Class

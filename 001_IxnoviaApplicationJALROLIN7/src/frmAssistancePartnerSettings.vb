@@ -32,7 +32,8 @@ Public Class frmAssistancePartnerSettings
         _Messenger = Me.Base.Messenger
         _ErrorProvider = New ErrorProvider
         ' A blink rate of 0 keeps the error icon steady instead of flashing.
-        _ErrorProvider.BlinkRate = 0
+        ' A steady icon, as a blink rate of 0 gives on .NET; Mono rejects that rate in SetError.
+        _ErrorProvider.BlinkStyle = ErrorBlinkStyle.NeverBlink
         ' The bindings use the settings object assigned above, so this call must stay last.
         SetDataBindings()
     End Sub

@@ -25,7 +25,8 @@ Friend Class frmGeneralSettings
         _GeneralSettings.GeneralSettingsRow.AcceptChanges()
 
         _ErrorProvider = New ErrorProvider
-        _ErrorProvider.BlinkRate = 0
+        ' A steady icon, as a blink rate of 0 gives on .NET; Mono rejects that rate in SetError.
+        _ErrorProvider.BlinkStyle = ErrorBlinkStyle.NeverBlink
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
 
@@ -194,5 +195,9 @@ Friend Class frmGeneralSettings
         ' Credentials stay decrypted only while the dialog is open. Every close path, including
         ' Cancel and the window close box, re-encrypts them here before the row is stored.
         _GeneralSettings.EncryptCredentials()
+        ' The fields re-read the encrypted values, or Mono's validation on close writes the plain
+        ' text back into the row.
+        Me.txtSQLUserName.DataBindings(0).ReadValue()
+        Me.txtSQLPassword.DataBindings(0).ReadValue()
     End Sub
 End Class

@@ -35,7 +35,8 @@ Friend Class frmMandateSettings
         _ErrorProvider = New ErrorProvider
 
         ' Legt das Blinkintervall (in Millisekunden) fest. Der Standardwert ist 250. 
-        Me._ErrorProvider.BlinkRate = 0
+        ' A steady icon, as a blink rate of 0 gives on .NET; Mono rejects that rate in SetError.
+        _ErrorProvider.BlinkStyle = ErrorBlinkStyle.NeverBlink
 
         ' This must run after _MandateSettings is set, because every binding reads its
         ' MandateSettingsRow.

@@ -38,12 +38,19 @@ Namespace Ixnovia.GUI
     End Module
 
     ''' <summary>
-    ''' Blank 32x32 placeholder images.
+    ''' Plain 32x32 placeholder images: a framed square with the image's name, so a button can be
+    ''' found.
     ''' </summary>
     Public Class ImageSet32
 
-        Private Shared Function Blank() As Image
-            Return New Bitmap(32, 32)
+        Private Shared Function Blank(<Runtime.CompilerServices.CallerMemberName> Optional name As String = "") As Image
+            Dim image As New Bitmap(32, 32)
+            Using g As Graphics = Graphics.FromImage(image), font As New Font("Sans", 5.5F)
+                g.Clear(Color.WhiteSmoke)
+                g.DrawRectangle(Pens.Gray, 0, 0, 31, 31)
+                g.DrawString(name, font, Brushes.Black, New RectangleF(1, 1, 30, 30))
+            End Using
+            Return image
         End Function
 
         Public ReadOnly Property [New] As Image = Blank()
