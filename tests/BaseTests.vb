@@ -65,6 +65,7 @@ Public Class BaseTests
         b.Save(False, True)
         b.Dispose()
 
+        Assert.DoesNotContain("<Lock ", File.ReadAllText(DataFile(b.LockFileName)))
         Dim again As Base = StartBase()
         Dim row As dtsBase.tabMandateListRow = again.DataSet.tabMandateList(0)
         Assert.Equal("Muster", row.MandateName)
@@ -84,6 +85,24 @@ Public Class BaseTests
         Assert.Equal(0, b.DataSet.tabMandateList.Count)
         Assert.False(File.Exists(DataFile(mandateID & ".XML")))
         Assert.False(File.Exists(DataFile(mandateID & "_SIC.XML")))
+    End Sub
+
+    <Fact>
+    Public Sub ImperatorDialogUnlocksEverythingAndEndsTheModeWhenClosed()
+        Dim b As Base = StartWithMandate()
+        Dim deactivated As Boolean = False
+        AddHandler b.ImperatorModusDeactivated, Sub() deactivated = True
+        b.OnImperatorModusActivated()
+
+        Using dialog As New frmInternalFunctions(b)
+            dialog.Show()
+            dialog.Controls.OfType(Of Button).First(Function(c) c.Text = "Manuell entsperren").PerformClick()
+            Assert.False(File.Exists(DataFile(b.LockFileName)))
+            dialog.Close()
+        End Using
+
+        Assert.True(deactivated)
+        Assert.False(b.ImperatorModusActive)
     End Sub
 
     <Fact>

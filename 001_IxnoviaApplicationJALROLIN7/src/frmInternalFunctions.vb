@@ -22,7 +22,6 @@ Friend Class frmInternalFunctions
 
     Private Sub ButtonUnlock_Click(sender As Object, e As EventArgs) Handles ButtonUnlock.Click
         _Base.XMLUnlock()
-        MsgBox("Alle Sperren wurden aufgehoben.", MsgBoxStyle.Information, Me.Text)
     End Sub
 
     Private Sub frmInternalFunctions_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
