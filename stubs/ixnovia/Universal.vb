@@ -40,16 +40,11 @@ Namespace ixnoviaUniversal
     Public Class Files
 
         Public Class SplitFileNameResult
-            Public Property Path As String
             Public Property FileNameBody As String
-            Public Property Extension As String
         End Class
 
         Public Shared Function SplitFileName(fullFileName As String) As SplitFileNameResult
-            Return New SplitFileNameResult With {
-                .Path = IO.Path.GetDirectoryName(fullFileName),
-                .FileNameBody = IO.Path.GetFileNameWithoutExtension(fullFileName),
-                .Extension = IO.Path.GetExtension(fullFileName)}
+            Return New SplitFileNameResult With {.FileNameBody = IO.Path.GetFileNameWithoutExtension(fullFileName)}
         End Function
 
     End Class
