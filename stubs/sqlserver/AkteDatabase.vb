@@ -12,8 +12,8 @@ Public Class AkteDatabase
     Private ReadOnly _Lock As New Object
 
     ''' <summary>
-    ''' One column of a result: its name and its SQL Server type (int, bit, decimal, datetime,
-    ''' float or nvarchar).
+    ''' One column of a result: its name and its SQL Server type (int, bit, decimal, datetime or
+    ''' nvarchar).
     ''' </summary>
     Public Class ResultColumn
         Public Property Name As String
@@ -42,7 +42,6 @@ Public Class AkteDatabase
             Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Byte : Return "int"
             Case TypeCode.Boolean : Return "bit"
             Case TypeCode.Decimal : Return "decimal"
-            Case TypeCode.Double, TypeCode.Single : Return "float"
             Case TypeCode.DateTime : Return "datetime"
             Case Else : Return "nvarchar"
         End Select
@@ -80,7 +79,7 @@ Public Class AkteDatabase
             Using command As New SqliteCommand(sql, _Connection), reader As SqliteDataReader = command.ExecuteReader()
                 For i As Integer = 0 To reader.FieldCount - 1
                     Dim declared As String = reader.GetDataTypeName(i).ToLowerInvariant
-                    If Not {"int", "bit", "decimal", "float", "datetime", "nvarchar"}.Contains(declared) Then declared = "nvarchar"
+                    If Not {"int", "bit", "decimal", "datetime", "nvarchar"}.Contains(declared) Then declared = "nvarchar"
                     result.Columns.Add(New ResultColumn With {.Name = reader.GetName(i), .SqlType = declared})
                 Next
                 While reader.Read()

@@ -11,7 +11,6 @@ Public Class TdsServer
 
     Private Const PacketSize As Integer = 4096
     Private Const TypeSqlBatch As Byte = 1
-    Private Const TypeRpc As Byte = 3
     Private Const TypeReply As Byte = 4
     Private Const TypeLogin7 As Byte = 16
     Private Const TypePreLogin As Byte = 18
@@ -74,11 +73,6 @@ Public Class TdsServer
                             ' The text follows the ALL_HEADERS block, whose first DWORD is its length.
                             Dim headersLength As Integer = BitConverter.ToInt32(message, 0)
                             RunBatch(Encoding.Unicode.GetString(message, headersLength, message.Length - headersLength), reply)
-                            Send(stream, reply.ToArray)
-                        Case TypeRpc
-                            Dim reply As New TokenWriter
-                            reply.Error(2812, 16, "Gespeicherte Prozeduren und Parameter werden nicht unterstützt.", _DatabaseName)
-                            reply.Done(&H2, 0)
                             Send(stream, reply.ToArray)
                     End Select
                 Loop

@@ -88,7 +88,6 @@ Public Class TokenWriter
                 Case "int" : _Writer.Write(New Byte() {&H26, 4})
                 Case "bit" : _Writer.Write(New Byte() {&H68, 1})
                 Case "decimal" : _Writer.Write(New Byte() {&H6A, 9, 18, DecimalScale})
-                Case "float" : _Writer.Write(New Byte() {&H6D, 8})
                 Case "datetime" : _Writer.Write(New Byte() {&H6F, 8})
                 Case Else
                     _Writer.Write(CByte(&HE7))
@@ -129,8 +128,6 @@ Public Class TokenWriter
                 _Writer.Write(CByte(4)) : _Writer.Write(Convert.ToInt32(value, invariant))
             Case "bit"
                 _Writer.Write(CByte(1)) : _Writer.Write(CByte(If(Convert.ToBoolean(value, invariant), 1, 0)))
-            Case "float"
-                _Writer.Write(CByte(8)) : _Writer.Write(Convert.ToDouble(value, invariant))
             Case "decimal"
                 Dim scaled As Long = CLng(Math.Round(Convert.ToDecimal(value, invariant) * CDec(10 ^ DecimalScale), MidpointRounding.AwayFromZero))
                 _Writer.Write(CByte(9))
