@@ -30,12 +30,29 @@ Public Class BaseTests
         Assert.Equal("Neuer Mandant (1)", b.MandateSelectionListView(0)("Entry"))
         Assert.True(File.Exists(DataFile(b.Session.MandateID & ".XML")))
         Assert.True(File.Exists(DataFile(b.Session.MandateID & "_SIC.XML")))
-        Assert.True(b.DataSet.tabMandateList.Count >= b.GeneralSettings.GeneralSettingsRow.MaxMandates)
         Using tree As New MainTreeview
             tree.Build(b.Session)
             Assert.Equal("Neuer Mandant (1)", tree.Nodes(0).Text)
             Assert.Equal({"Einstellungen allgemein", "Assistance-Partner Einstellungen"}, tree.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray)
             tree.Unload()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewMandateButtonAddsOneMandateAndRefusesTheNextWith321()
+        ixnoviaUniversal.Messenger.AutoAnswer = MsgBoxResult.Yes
+        Using main As New frmMain
+            main.Show()
+            System.Windows.Forms.Application.DoEvents()
+
+            main.ToolStripButtonNewMandate.PerformClick()
+            Assert.Equal(1, main.MainToolStripMandateComboBox.Items.Count)
+            ixnoviaUniversal.Messenger.AutoAnswered.Clear()
+            main.ToolStripButtonNewMandate.PerformClick()
+
+            Assert.Equal({321}, ixnoviaUniversal.Messenger.AutoAnswered)
+            Assert.Equal(1, main.MainToolStripMandateComboBox.Items.Count)
+            main.Close()
         End Using
     End Sub
 
@@ -61,6 +78,9 @@ Public Class BaseTests
     <Fact>
     Public Sub SaveWritesTheDatabaseAndTheMandateFileAndQuitReleasesTheLocks()
         Dim b As Base = StartWithMandate()
+        ' Save stores the last used mandate only once the general settings are loaded, as the
+        ' New mandate button loads them.
+        Assert.NotNull(b.GeneralSettings)
         b.Session.MandateSettings.MandateSettingsRow.MandateName = "Muster"
         b.Save(False, True)
         b.Dispose()

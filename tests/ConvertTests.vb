@@ -69,6 +69,19 @@ Public Class ConvertTests
     End Sub
 
     <Fact>
+    Public Sub LicenceDateWithin90DaysGives336AndAPastOneGives337()
+        Dim row As dtsBase.tabGeneralSettingsRow = _Base.GeneralSettings.GeneralSettingsRow
+        row.LicenceLimitDate = Today.AddDays(10)
+        Dim soon = _Base.GeneralSettings.Validate(ValdiationLevels.Convert)
+        Assert.Equal(336, soon.MessageID)
+        Assert.Equal({Today.AddDays(10).ToString("dd.MM.yyyy")}, soon.MsgParams)
+
+        row.LicenceLimitDate = Today.AddDays(-10)
+
+        Assert.Equal(337, _Base.GeneralSettings.Validate(ValdiationLevels.Convert).MessageID)
+    End Sub
+
+    <Fact>
     Public Sub PaymentsThatAllMatchAreBookedToTheirDebtors()
         Dim result As ConversionResult = Convert("0;AP;12345;05.03.2026;150,50;x;x;x",
                                                  "1;4711;100,00;x;Schaden Meier;x;x;10.02.2026",

@@ -34,12 +34,10 @@ Public MustInherit Class ProgramTestBase
     End Function
 
     ''' <summary>
-    ''' A started program with one new mandate opened, as the New mandate button does it: only
-    ''' below the licence's MaxMandates.
+    ''' A started program with one new mandate opened.
     ''' </summary>
     Friend Function StartWithMandate() As Base
         Dim b As Base = StartBase()
-        If b.DataSet.tabMandateList.Count >= b.GeneralSettings.GeneralSettingsRow.MaxMandates Then Throw New InvalidOperationException("321")
         b.CreateNewSession(b.AddMandate(""))
         Return b
     End Function

@@ -19,6 +19,11 @@ Namespace ixnoviaUniversal
         ''' </summary>
         Public Shared Property AutoAnswer As MsgBoxResult? = Nothing
 
+        ''' <summary>
+        ''' The IDs of the messages answered by AutoAnswer, in order, for a test to read.
+        ''' </summary>
+        Public Shared ReadOnly Property AutoAnswered As New List(Of Integer)
+
         Public Sub LoadMessageFile(fileName As String)
             Dim doc As New XmlDocument
             doc.Load(fileName)
@@ -75,7 +80,10 @@ Namespace ixnoviaUniversal
         End Function
 
         Public Function Show(ParamArray params() As String) As MsgBoxResult
-            If Messenger.AutoAnswer.HasValue Then Return Messenger.AutoAnswer.Value
+            If Messenger.AutoAnswer.HasValue Then
+                Messenger.AutoAnswered.Add(ID)
+                Return Messenger.AutoAnswer.Value
+            End If
             Return MsgBox(Text(params), Style, Title)
         End Function
 
