@@ -31,7 +31,6 @@ Public Class frmAssistancePartnerSettings
         _AssistancePartnerSettings = session.AssistancePartnerSettings
         _Messenger = Me.Base.Messenger
         _ErrorProvider = New ErrorProvider
-        ' A blink rate of 0 keeps the error icon steady instead of flashing.
         ' A steady icon, as a blink rate of 0 gives on .NET; Mono rejects that rate in SetError.
         _ErrorProvider.BlinkStyle = ErrorBlinkStyle.NeverBlink
         ' The bindings use the settings object assigned above, so this call must stay last.

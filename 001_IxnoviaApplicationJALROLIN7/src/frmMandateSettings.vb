@@ -34,7 +34,6 @@ Friend Class frmMandateSettings
 
         _ErrorProvider = New ErrorProvider
 
-        ' Legt das Blinkintervall (in Millisekunden) fest. Der Standardwert ist 250. 
         ' A steady icon, as a blink rate of 0 gives on .NET; Mono rejects that rate in SetError.
         _ErrorProvider.BlinkStyle = ErrorBlinkStyle.NeverBlink
 

@@ -2,7 +2,7 @@
 
 ''' <summary>
 ''' AkteSqlServer.exe [--port N] [--database NAME] [--user NAME] [--password TEXT] [--data FILE]
-''' Listens on 127.0.0.1 until Enter is pressed or the process ends.
+''' Listens on 127.0.0.1 until the process ends.
 ''' </summary>
 Module Program
 
