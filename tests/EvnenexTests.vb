@@ -51,6 +51,29 @@ Public Class EvnenexTests
     End Sub
 
     <Fact>
+    Public Sub AFailedQueryLeavesTheConnectionReadyForTheNextOne()
+        Using server As New AkteSqlServer.TdsServer("Akte", "buchhaltung", "geheim", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sample-akte.xml"))
+            Dim connectionString As String = "Data Source=127.0.0.1," & server.Start(0) & ";Database=Akte;User ID=buchhaltung;Password=geheim"
+            Dim execute = Sub(sql As String)
+                              Using admin As New SqlClient.SqlConnection(connectionString), command As New SqlClient.SqlCommand(sql, admin)
+                                  admin.Open()
+                                  command.ExecuteNonQuery()
+                              End Using
+                          End Sub
+            Using connector As New EvnenexSQLConnector(New SqlClient.SqlConnection(connectionString), AkteServer.MandateNo)
+                execute("ALTER TABLE dbo.Zeitraum RENAME TO Zeitraum_weg")
+                Assert.Throws(Of EvnenexSQLConnector.UnexpectedConnectorException)(Function() connector.GetFiscalYears())
+                Assert.Equal(3, connector.OPExtractor.GetOPs(12).Count)
+
+                execute("ALTER TABLE dbo.Zeitraum_weg RENAME TO Zeitraum")
+                execute("ALTER TABLE dbo.Buchungssatz RENAME TO Buchungssatz_weg")
+                Assert.Throws(Of EvnenexOPExtractor.UnexpectedOpExtractorException)(Function() connector.OPExtractor.GetOPs(12))
+                Assert.Equal(2, connector.GetFiscalYears().Count)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RawResultIsExportedAndImportedAgain()
         Dim fileName As String = Path.Combine(Path.GetTempPath(), "op_" & Guid.NewGuid.ToString("N") & ".xml")
         Try

@@ -41,7 +41,8 @@ Public Class MTAWriterTests
         encodings.AddtabBookingKeyEncodingRow(9, 3)
         Dim table = Bookings()
         table.AddtabBookingsRow(119D, "S", 1200, 5, 9, 8400, 0, #3/15/2024#, "R100", "4711", 1, 500, "Rechnung 4711", image)
-        table.AddtabBookingsRow(50.5D, "H", 10001, 0, 0, 1200, 7, #3/16/2024#, "Z1", "", 0, 0, "Zahlung", "")
+        ' A link of blanks is no link.
+        table.AddtabBookingsRow(50.5D, "H", 10001, 0, 0, 1200, 7, #3/16/2024#, "Z1", "", 0, 0, "Zahlung", "  ")
 
         Dim result = New MTAWriter(42, encodings).WriteMTAFiles(_Folder, True, 3, 2024, table, Nothing, False)
 
@@ -67,6 +68,7 @@ Public Class MTAWriterTests
         Assert.Contains("psGesFiBuEndNrSoll=07", credit)
         Assert.DoesNotContain(credit, Function(l) l.StartsWith("plStschlNr"))
         Assert.DoesNotContain("[Kostenrechnung]", credit)
+        Assert.DoesNotContain("[Belege]", credit)
         Assert.Equal("END_OF_FILE", text.Last)
     End Sub
 
@@ -82,10 +84,10 @@ Public Class MTAWriterTests
         Assert.Contains("plKundeNr=10001", Lines(result.DebtorsMTAFileName))
         Assert.Contains("Lieferant AG", Lines(result.CreditorsMTAFileName))
         Dim text = Lines(result.BookingsMTAFileName)
-        ' A fiscal year from April: January is its tenth month and it ends in the next year.
+        ' A fiscal year from April: January is its tenth month, so the year began in April 2023.
         Assert.Contains("pbyMonat=10", text)
         Dim block = text.Skip(text.IndexOf("[Stammkonten]")).ToList
-        Assert.Equal({"[Stammkonten]", "psWjBeginn=2024", "psWjEnde=2025", "[Stammkonto]", "plNr=10001", "plRk_Nr=10000",
+        Assert.Equal({"[Stammkonten]", "psWjBeginn=2023", "psWjEnde=2024", "[Stammkonto]", "plNr=10001", "plRk_Nr=10000",
                       "psBezeichnung=Kundin Beispiel GmbH und Co. KG", "psKurzbezeichnung=Kundin Beispiel GmbH"}, block.Take(8).ToArray)
         Assert.Contains("plRk_Nr=70000", block)
     End Sub

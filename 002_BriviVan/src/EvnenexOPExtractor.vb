@@ -193,6 +193,8 @@ Public Class EvnenexOPExtractor
             End If
 
         Catch SQLExc As Exception
+            ' A failed query leaves the shared connection open, and the next Open would throw.
+            _EvnenexSQLConnector.EvnenexSQLConnection.Close()
             ' Every failure inside the Try, including a DBNull field cast above, is wrapped with
             ' its message and stack trace.
             Throw New UnexpectedOpExtractorException("EvnenexOPExtraktor: " &

@@ -124,6 +124,8 @@ Public Class EvnenexSQLConnector
                 Throw New MandateNoNotFoundException("EvnenexSQLConnector: Mandanten-Nr.: " & _MandateNo.ToString & " existiert nicht.")
             End If
         Catch SQLExc As Exception
+            ' A failed query leaves the connection open, and the next Open would throw.
+            _SQLConn.Close()
             ' The not-found case is passed on as is, and all other errors are wrapped.
             If (TypeOf (SQLExc) Is MandateNoNotFoundException) Then
                 Throw SQLExc
@@ -178,6 +180,7 @@ Public Class EvnenexSQLConnector
             ' Leaves all filled rows unchanged.
             WJList.AcceptChanges()
         Catch SQLExc As Exception
+            _SQLConn.Close()
             Throw New UnexpectedConnectorException("EvnenexSQLConnector:" &
                 "Fehler beim Ermitteln der Wirtschaftsjahre." & vbNewLine &
                 "Bitte verständigen Sie den Support" & vbNewLine & vbNewLine &

@@ -296,7 +296,7 @@ Public Class MTAWriter
 
                     ' Validation has already checked that a non-blank link points to an existing
                     ' file.
-                    If b.DocumentLink.Length > 0 Then
+                    If b.DocumentLink.Trim.Length > 0 Then
                         Dim fi As New FileInfo(b.DocumentLink)
                         If ExportImageFiles Then
                             ' Only the file name is kept. Images with the same name from different
@@ -332,14 +332,18 @@ Public Class MTAWriter
             ' account-descriptions-only mode.
             If PersonalMasterData IsNot Nothing AndAlso PersonalMasterData.Count > 0 Then
                 wrt.WriteLine("  [Stammkonten]")
-                wrt.WriteLine("    psWjBeginn=" & BookingYear.ToString())
+                ' A booking month before the fiscal-year start month belongs to the fiscal year
+                ' that began in the previous calendar year.
+                Dim FiscalYearBegin As Integer = BookingYear
+                If BookingMonth < Me._FiscalYearBeginMonth Then FiscalYearBegin -= 1
+                wrt.WriteLine("    psWjBeginn=" & FiscalYearBegin.ToString())
 
                 ' A fiscal year that does not start in January runs into the next calendar year,
-                ' so its end year is BookingYear + 1.
+                ' so its end year is one after its begin year.
                 If Me._FiscalYearBeginMonth <> 1 Then
-                    wrt.WriteLine("    psWjEnde=" & (BookingYear + 1).ToString())
+                    wrt.WriteLine("    psWjEnde=" & (FiscalYearBegin + 1).ToString())
                 Else
-                    wrt.WriteLine("    psWjEnde=" & BookingYear.ToString())
+                    wrt.WriteLine("    psWjEnde=" & FiscalYearBegin.ToString())
                 End If
 
                 For Each pm As dtsEvnenex.tabPersonalMasterDataRow In PersonalMasterData.Rows
