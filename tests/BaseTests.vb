@@ -16,6 +16,7 @@ Public Class BaseTests
         Assert.Equal(1, first.GeneralSettings.GeneralSettingsRow.MaxMandates)
         Assert.Equal(Today.AddYears(3).AddDays(1), first.GeneralSettings.GeneralSettingsRow.LicenceLimitDate)
         Assert.Equal(0, first.MandateSelectionListView.Count)
+        Assert.False(first.HasMandates)
         first.Dispose()
 
         Dim second As Base = StartBase()
@@ -28,6 +29,7 @@ Public Class BaseTests
         Dim b As Base = StartWithMandate()
 
         Assert.Equal("Neuer Mandant (1)", b.MandateSelectionListView(0)("Entry"))
+        Assert.True(b.HasMandates)
         Assert.True(File.Exists(DataFile(b.Session.MandateID & ".XML")))
         Assert.True(File.Exists(DataFile(b.Session.MandateID & "_SIC.XML")))
         Using tree As New MainTreeview
@@ -52,6 +54,81 @@ Public Class BaseTests
 
             Assert.Equal({321}, ixnoviaUniversal.Messenger.AutoAnswered)
             Assert.Equal(1, main.MainToolStripMandateComboBox.Items.Count)
+            main.Close()
+        End Using
+    End Sub
+
+    Private Shared Function ShowMain() As frmMain
+        ixnoviaUniversal.Messenger.AutoAnswer = MsgBoxResult.Yes
+        Dim main As New frmMain
+        main.Show()
+        System.Windows.Forms.Application.DoEvents()
+        Return main
+    End Function
+
+    Private Shared Function FirstMandateID(main As frmMain) As Integer
+        Return CInt(CType(main.MainToolStripMandateComboBox.Items(0), DataRowView)("MandateID"))
+    End Function
+
+    ''' <summary>
+    ''' Deletes the open mandate with the toolbar button, typing the confirmation code as asked.
+    ''' </summary>
+    Private Shared Sub DeleteWithToolbar(main As frmMain)
+        Using typeCode As New Timer With {.Interval = 100}
+            AddHandler typeCode.Tick, Sub()
+                                          Dim box As Form = System.Windows.Forms.Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot main AndAlso f.TopLevel AndAlso f.Controls.OfType(Of TextBox).Any)
+                                          If box Is Nothing Then Exit Sub
+                                          typeCode.Stop()
+                                          box.Controls.OfType(Of TextBox).First.Text = "ICH_WILL_DIESEN_MANDANTEN_LÖSCHEN"
+                                          box.AcceptButton.PerformClick()
+                                      End Sub
+            typeCode.Start()
+            main.ToolStripButtonDeleteMandante.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeleteButtonAddsTheFirstMandateAgainOnANewDatabaseAndLaterLeavesNothingToConvert()
+        Using main As frmMain = ShowMain()
+            main.ToolStripButtonNewMandate.PerformClick()
+            ixnoviaUniversal.Messenger.AutoAnswered.Clear()
+            DeleteWithToolbar(main)
+
+            ' The database was created in this run, so a new first mandate replaces the deleted one.
+            Assert.Equal({31, 26, 33}, ixnoviaUniversal.Messenger.AutoAnswered)
+            Assert.Equal(1, main.MainToolStripMandateComboBox.Items.Count)
+            main.Close()
+        End Using
+
+        Using main As frmMain = ShowMain()
+            main.ShowMandate(FirstMandateID(main))
+            DeleteWithToolbar(main)
+
+            Assert.Equal(0, main.MainToolStripMandateComboBox.Items.Count)
+            Assert.False(main.ToolStripButtonDeleteMandante.Enabled)
+            Assert.False(main.ToolStripButtonConvertSettlementReport.Enabled)
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OpeningAMandateHeldByAnotherProcessKeepsTheOpenOneWithItsPageAndItsUpdates()
+        Using main As frmMain = ShowMain()
+            main.ToolStripButtonNewMandate.PerformClick()
+            Dim tree As MainTreeview = main.SplitContainer1.Panel1.Controls.OfType(Of MainTreeview).Single
+            tree.SelectedNode = tree.Nodes(0).Nodes(0)
+            Dim page As Form = main.SplitContainer1.Panel2.Controls.OfType(Of Form).Single
+            Dim mandateID As Integer = FirstMandateID(main)
+            Using other As Process = Process.Start(New ProcessStartInfo("sleep", "30") With {.UseShellExecute = False})
+                File.WriteAllText(DataFile("JALROLIN-7DataLock.XML"), "<Locks><Lock File=""" & mandateID & ".XML"" ProcessId=""" & other.Id & """ /></Locks>")
+                main.ShowMandate(mandateID)
+                other.Kill()
+                other.WaitForExit()
+            End Using
+
+            Assert.Same(page, main.SplitContainer1.Panel2.Controls.OfType(Of Form).Single)
+            DirectCast(DirectCast(tree.Nodes(0).Nodes(0).Tag, NodeTagInfo).LogicObject, MandateSettings).MandateSettingsRow.MandateName = "Muster"
+            Assert.Equal("Muster (1)", CType(main.MainToolStripMandateComboBox.Items(0), DataRowView)("Entry"))
             main.Close()
         End Using
     End Sub
@@ -127,8 +204,14 @@ Public Class BaseTests
 
     <Fact>
     Public Sub OlderDatabaseThatCannotBeUpdatedFailsWithMessage2AndIsRestored()
+        ' A data folder whose own name holds the marker of the session copies.
+        Dim folder As String = DataFile("Sicherung_SIC")
+        Directory.CreateDirectory(folder)
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(RegistryPath)
+            key.SetValue("DataPath", folder)
+        End Using
         StartWithMandate().Dispose()
-        Dim database As String = DataFile("JALROLIN-7Database.xml")
+        Dim database As String = Path.Combine(folder, "JALROLIN-7Database.xml")
         File.WriteAllText(database, File.ReadAllText(database).Replace(">23.12.1<", ">x<"))
         Dim before As String = File.ReadAllText(database)
         Dim b As New Base
@@ -137,7 +220,7 @@ Public Class BaseTests
 
         Assert.Equal(b.Messenger.Message(2).Text(b.ProductName), ex.Message)
         Assert.Equal(before, File.ReadAllText(database))
-        Assert.Empty(Directory.GetDirectories(DataFolder))
+        Assert.Empty(Directory.GetDirectories(folder))
     End Sub
 
 End Class

@@ -45,6 +45,12 @@ Public Class ConversionPartsTests
         Dim ex = Assert.Throws(Of ApplicationException)(Function() New AssistancePartnerReader(session).GetStatement(fileName))
         Assert.EndsWith("Zeile:  3", ex.Message)
         Assert.Equal(FileTypes.Unknown, session.GetFileInfo(WriteAdvice("Kein Avis")).FileType)
+
+        ' A header of too few fields needs a number; a header with a bad date fails the read.
+        Assert.True(session.GetFileInfo(WriteAdvice("0;AP;12345", "1;4711;100,00;x;Schaden Meier;x;x;10.01.2024")).SettlementNoRequired)
+        Dim badDate As String = WriteAdvice("0;AP;12345;kein Datum;100,00;x;x;x", "1;4711;100,00;x;Schaden Meier;x;x;10.01.2024")
+        ex = Assert.Throws(Of ApplicationException)(Function() New AssistancePartnerReader(session).GetStatement(badDate))
+        Assert.EndsWith("Zeile:  1", ex.Message)
     End Sub
 
     <Fact>
@@ -67,6 +73,19 @@ Public Class ConversionPartsTests
         Assert.False(result.Mappings(1).MaxDiffAmountExceeded)
         Assert.True(result.Mappings(2).MaxDiffAmountExceeded)
         Assert.Null(result.Mappings(3).OPItems)
+
+        ' A credit within the tolerance, and one payment with three candidates: two payments matched.
+        statement.Items.Clear()
+        statement.Items.Add(New StatementItem(statement) With {.OpenItemNumber = "4714", .Amount = -20D, .Type = StatementItemAmountTypes.OpenItemAmount})
+        statement.Items.Add(New StatementItem(statement) With {.OpenItemNumber = "4715", .Amount = 10D, .Type = StatementItemAmountTypes.OpenItemAmount})
+        openItems.Add(New OPItem(10004, "4714", #1/13/2024#, -21D))
+        openItems.AddRange(Enumerable.Range(1, 3).Select(Function(i) New OPItem(10004 + i, "4715", #1/14/2024#, 10D)))
+
+        result = New OPMapper().Map(statement, openItems, VoucherNoCompareDirection.Complete, 5D)
+
+        Assert.False(result.Mappings(0).MaxDiffAmountExceeded)
+        Assert.Equal(3, result.Mappings(1).OPItems.Count)
+        Assert.Equal(100D, result.MapRate)
     End Sub
 
     <Fact>

@@ -65,6 +65,11 @@ Public Class SettingsTests
         Dim duplicate = check("ClearanceAccount", "1360")
         Assert.Equal(268, duplicate.MessageID)
         Assert.Equal({"Klärungskonto", "Verrechnungskonto"}, duplicate.MsgParams)
+        ' The debtor account and the booking key are no accounts to clash with.
+        row("DebtorAccount") = 1361
+        row("DiscountAccountRegularVATBookingKey") = 3
+        Assert.Equal(-1, check("ClearanceAccount", "1361").MessageID)
+        Assert.Equal(-1, check("DiscountAccountRegularVAT", "3").MessageID)
     End Sub
 
     <Fact>

@@ -82,6 +82,7 @@ Friend Class AssistancePartnerReader
         Dim statement As New Statement(fullfilename)
         Dim lineNumber As Integer
         Dim isDataValid As Boolean = True
+        Dim headerFailed As Boolean = False
 
         Dim myStream As IO.StreamReader = Nothing
         Try
@@ -103,6 +104,7 @@ Friend Class AssistancePartnerReader
                     ' The header needs at least 8 fields. Only fields 2 (number), 3 (date) and 4
                     ' (total) are used.
                     If ar.Count <= 7 Then
+                        isDataValid = True
                     Else
                         isDataValid = True
                         'Rechnungsnummer
@@ -144,7 +146,9 @@ Friend Class AssistancePartnerReader
                         End If
                     End If
                     ' Date and total are taken only when all three header checks pass. A failed
-                    ' header does not stop reading.
+                    ' header does not stop reading; a failed date or total after a valid number
+                    ' fails a full read at its end.
+                    headerFailed = isDataValid AndAlso newStatementNumber > 0
                     If isDataValid = False Then
                         statement.Number = newStatementNumber.ToString
                         statement.Date = newStatementDate
@@ -218,11 +222,11 @@ Friend Class AssistancePartnerReader
                     Exit Do
                 End If
             Loop
-            ' Only a full read throws, naming the line where reading stopped. In probe mode the
-            ' partial statement is returned.
+            ' Only a full read throws, naming the header line or the line where reading stopped. In
+            ' probe mode the partial statement is returned.
             If fileInfoOnly = False Then
-                If isDataValid Then
-                    Throw New ApplicationException("Fehler beim Auslesen der Assistance-Partner CSV -Datei, Zeile:  " & lineNumber.ToString)
+                If isDataValid Or headerFailed Then
+                    Throw New ApplicationException("Fehler beim Auslesen der Assistance-Partner CSV -Datei, Zeile:  " & If(headerFailed, 1, lineNumber).ToString)
                 End If
             End If
         Catch ex As Exception

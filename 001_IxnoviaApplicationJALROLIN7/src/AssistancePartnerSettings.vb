@@ -292,11 +292,11 @@ Friend Class AssistancePartnerSettings
 
         ' Zero is never treated as a duplicate, so several empty (0) accounts can coexist.
         If accountNo > 0 Then
-            ' Compares the new value against the stored row values of every other column whose
-            ' name contains "account", ignoring case. This includes DebtorAccount and the
-            ' booking-key column. The field being edited is excluded by name, so its own old
-            ' value never counts as a duplicate.
-            Dim otherAccounts = Session.DataSet.tabAssistancePartnerSettings.Columns.Cast(Of DataColumn).Where(Function(c) c.ColumnName.Trim.ToLower.Contains("account") AndAlso c.ColumnName.Trim.ToLower <> accountName.ToLower)
+            ' Compares the new value against the stored row values of the other accounts that are
+            ' checked for duplicates; DebtorAccount and the booking-key column are not among them.
+            ' The field being edited is excluded by name, so its own old value never counts as a
+            ' duplicate.
+            Dim otherAccounts = Session.DataSet.tabAssistancePartnerSettings.Columns.Cast(Of DataColumn).Where(Function(c) {"SettlementAccount", "ClearanceAccount", "DiscountAccountRegularVAT"}.Contains(c.ColumnName) AndAlso c.ColumnName.Trim.ToLower <> accountName.ToLower)
             Dim dupAccount = otherAccounts.Select(Function(c) c.ColumnName).ToList.Select(Function(cn) New Tuple(Of Integer, String)(Convert.ToInt32(AssistancePartnerSettingsRow(cn)), cn)).ToList.Where(Function(a) a.Item1 = accountNo).FirstOrDefault
 
             If Not dupAccount Is Nothing Then

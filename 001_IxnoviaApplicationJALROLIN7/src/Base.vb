@@ -425,8 +425,8 @@ Friend Class Base
             Dim myRetVal As Boolean = False
 
             '---Mandate checken----
-            If DataSet.tabMandateList.Count = 0 Then
-                'Es sind keine Mandanten vorhanden!
+            If DataSet.tabMandateList.Count > 0 Then
+                'Es sind Mandanten vorhanden!
 
                 myRetVal = True
 
@@ -688,7 +688,8 @@ Friend Class Base
             End If
 
             ' A user abort and MandateLockedException end the switch quietly: nothing is rethrown
-            ' and SessionChanged is not raised.
+            ' and SessionChanged is not raised; the old session stays open with its handler and
+            ' progress forms.
             Dim doRaise As Boolean = False
 
             'wegen Abbruch kommt es zu keinem Fehler
@@ -709,6 +710,9 @@ Friend Class Base
                     Session = Nothing
                 End If
                 Throw ex
+            ElseIf Session IsNot Nothing Then
+                AddHandler Session.MandateSettingsChanged, AddressOf Session_MandateSettingsChanged
+                Session.EnableProgressForms = True
             End If
 
         End Try

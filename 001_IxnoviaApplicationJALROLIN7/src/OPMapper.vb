@@ -50,7 +50,8 @@ Friend Class OPMapper
                             Dim actualdiffAmt As Decimal = 0
 
                             ' For a statement amount of 100 and a tolerance of 5, the bounds are
-                            ' 95 and 105. A zero amount makes both bounds 0.
+                            ' 95 and 105; for -100 they are -105 and -95. A zero amount makes both
+                            ' bounds 0.
                             Dim minAmt As Decimal = Decimal.Multiply(Decimal.Subtract(Math.Abs(stateAmt), Math.Abs(maxDiffAmount)), Math.Sign(stateAmt))
                             Dim maxAmt As Decimal = Decimal.Multiply(Decimal.Add(Math.Abs(stateAmt), Math.Abs(maxDiffAmount)), Math.Sign(stateAmt))
 
@@ -58,7 +59,7 @@ Friend Class OPMapper
                             ' tolerance.
                             actualdiffAmt = Math.Abs(Decimal.Subtract(stateAmt, oPBal))
                             foundMapItem.DifferenceAmount = actualdiffAmt
-                            If oPBal < minAmt OrElse oPBal > maxAmt Then
+                            If oPBal < Math.Min(minAmt, maxAmt) OrElse oPBal > Math.Max(minAmt, maxAmt) Then
                                 foundMapItem.MaxDiffAmountExceeded = True
                             End If
 
@@ -79,10 +80,9 @@ Friend Class OPMapper
             Dim postwithOPs As List(Of OPItem) =
                 (From m In mapItems Where m.OPItems IsNot Nothing AndAlso m.OPItems.Any From o In m.OPItems Select o).ToList
 
-            ' This counts matched open items, not statement items, so a statement item with
-            ' several candidates counts once for each. For 3 of 4, the rate is 0.75, which becomes
-            ' 75.
-            mappedRate = Math.Round(CDec(postwithOPs.Count / mapItems.Count), 2, MidpointRounding.AwayFromZero) * 100
+            ' This counts matched statement items, so a statement item with several candidates
+            ' counts once. For 3 of 4, the rate is 0.75, which becomes 75.
+            mappedRate = Math.Round(CDec(mapItems.Where(Function(m) m.OPItems IsNot Nothing AndAlso m.OPItems.Any).Count / mapItems.Count), 2, MidpointRounding.AwayFromZero) * 100
 
             'max payment date
             If postwithOPs.Count > 0 Then

@@ -76,6 +76,8 @@ Friend Class Session
             RaiseEvent InitializingComplete()
 
         Catch ex As Exception
+            ' Releases the lock of a file that was loaded before the failure.
+            If _XMLDBManager IsNot Nothing Then _XMLDBManager.Dispose()
             RaiseEvent InitializingFailed()
             ' Lock and create errors become readable session errors, InitializingFailed having
             ' been raised first; a user abort is passed on unchanged.

@@ -36,8 +36,8 @@ Friend Class Updater
         If files IsNot Nothing AndAlso files.Length > 0 Then
             For Each fileName As String In files
                 ' Deletes any top-level file whose name contains _SIC in any case, not only
-                ' session copies.
-                If fileName.ToUpper.Contains("_SIC") Then
+                ' session copies; the folder's own path does not count.
+                If Path.GetFileName(fileName).ToUpper.Contains("_SIC") Then
                     File.Delete(fileName)
                 End If
             Next
@@ -177,7 +177,7 @@ Friend Class Updater
             ' rethrows so Update also restores the backup.
             If Not ok Then
                 For Each sicFile As String In sicDataFiles
-                    Dim originalFile As String = sicFile.Replace("_SIC", "")
+                    Dim originalFile As String = sicFile.Remove(sicFile.LastIndexOf("_SIC"), 4)
                     If File.Exists(originalFile) Then File.Delete(originalFile)
                     File.Move(sicFile, originalFile)
                 Next

@@ -866,7 +866,8 @@ Public Class frmMain
 		Dim oldMandateID As Integer = -1
 
 		' A newly created database without mandates gets its first mandate at once; the selection
-		' below needs a second top-level node with a child.
+		' below needs the tree that AddMandate builds. When the add fails there is no session, and
+		' the -1 path below clears the tree.
 		If Not _Base.HasMandates And
 		 _Base.DataBaseCreated Then
 
@@ -874,7 +875,7 @@ Public Class frmMain
 			doShowMandate = False
 			_Messenger.Message(26).Show()
 			AddMandate()
-			_MainTreeview.SelectedNode = _MainTreeview.Nodes(1).Nodes(0)
+			If _Session Is Nothing Then doShowMandate = True Else _MainTreeview.SelectedNode = _MainTreeview.Nodes(0).Nodes(0)
 		End If
 
 		' -1 means no mandate: the tree is built for the current session and the empty form is
@@ -886,6 +887,7 @@ Public Class frmMain
 			SetComboBoxSelectedValue(Nothing)
 			InitDefaultForms()
 			LoadPanel(_FrmEmpty)
+			ShowControls()
 		End If
 
 
@@ -905,11 +907,14 @@ Public Class frmMain
 					doInit = False
 				Else
 					' When Base hands back the same session, forms and tree are not rebuilt; the
-					' handlers are still re-added because they were removed above.
+					' handlers are still re-added because they were removed above, and the
+					' combobox and the page of the session that stays open come back.
 					If _Session IsNot Nothing AndAlso
 					 _Session.Equals(_Base.Session) Then
 
 						doInit = False
+						SetComboBoxSelectedValue(oldMandateID)
+						ShowNodeMappedForm(_MainTreeview.SelectedNode)
 					End If
 
 					_Session = _Base.Session
@@ -1015,6 +1020,7 @@ Public Class frmMain
 
 		Dim frmS As New SplashForm(_Base.ProductName, _Base.SerialNo, _Base.Programversion, _Base.DataBaseVersion, statusline.ToString, autoCloseSeconds, "", _Base.DataPath)
 		frmS.ShowDialog(Me)
+		frmS.Dispose()
 	End Sub
 
 	''' <summary>
@@ -1071,7 +1077,7 @@ Public Class frmMain
 
 			Dim nodeTagInfo As NodeTagInfo = CType(node.Tag, NodeTagInfo)
 
-			If nodeTagInfo.Form IsNot Nothing Then
+			If nodeTagInfo IsNot Nothing AndAlso nodeTagInfo.Form IsNot Nothing Then
 
 				Dim doLoadPanel As Boolean = True
 

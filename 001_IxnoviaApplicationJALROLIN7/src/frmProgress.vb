@@ -67,9 +67,10 @@ Friend Class frmProgress
         Set(ByVal value As Integer)
             ' Negative values are ignored and the bar keeps its last value.
             If value >= 0 Then
+                Dim oldValue As Integer = ProgressBar1.Value
                 ProgressBar1.Value = value
                 If Not ProgressBar1.InvokeRequired Then
-                    If value > ProgressBar1.Value Then
+                    If value > oldValue Then
                         ProgressBar1.Refresh()
                         LabelMessage.Refresh()
                     End If
