@@ -34,7 +34,6 @@ Public Class EvnenexOPExtractor
     ByVal WithBalancedItems As Boolean,
     ByVal ImportFileName As String, ByVal ExportFileName As String) As dtsEvnenex.tabEvnenexOpenItemsDataTable
 
-        Dim fSoll As Boolean = True
         Dim SQLOpenItems As dtsEvnenex.tabEvnenexOpenItemsDataTable = Nothing
         Dim SQLStatement As String = ""
         Dim SelectOPsCommand As New SqlClient.SqlCommand
@@ -133,11 +132,9 @@ Public Class EvnenexOPExtractor
                         ' account is the debit account and the amount is negated. A debit booking
                         ' keeps the debit account and a positive amount.
                         If BuHaben Then
-                            If BuHaben = fSoll Then
-                                OPKto = HabenKto
-                                GegenKto = SollKto
-                                Bus_EuroBetrag *= -1
-                            End If
+                            OPKto = HabenKto
+                            GegenKto = SollKto
+                            Bus_EuroBetrag *= -1
                         Else
                             OPKto = SollKto
                             GegenKto = HabenKto

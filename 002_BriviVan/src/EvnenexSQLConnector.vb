@@ -86,7 +86,7 @@ Public Class EvnenexSQLConnector
 
         Dim RetValue As Integer = 0
         Dim GetPSIDStatement As String
-        Dim GetPSIDDataSet As New DataTable
+        Dim GetPSIDDataTable As New DataTable
         Dim GetPSIDCommand As New SqlClient.SqlCommand
         Dim GetPSIDDataAdapter As New SqlClient.SqlDataAdapter
 
@@ -110,16 +110,16 @@ Public Class EvnenexSQLConnector
             ' The connection must be closed here, as Open on an open connection throws.
             _SQLConn.Open()
             GetPSIDDataAdapter.SelectCommand = GetPSIDCommand
-            GetPSIDDataAdapter.Fill(GetPSIDDataSet)
+            GetPSIDDataAdapter.Fill(GetPSIDDataTable)
             _SQLConn.Close()
             ' Exactly one row is required. Both no row and several rows count as an unknown client
             ' number.
-            If GetPSIDDataSet IsNot Nothing AndAlso
-            GetPSIDDataSet.Rows IsNot Nothing AndAlso
-            GetPSIDDataSet.Rows.Count = 1 Then
+            If GetPSIDDataTable IsNot Nothing AndAlso
+            GetPSIDDataTable.Rows IsNot Nothing AndAlso
+            GetPSIDDataTable.Rows.Count = 1 Then
                 ' The column is selected as Ps_Id. DataRow lookup by name falls back to a
                 ' case-insensitive match, so PS_ID finds it.
-                RetValue = CType(GetPSIDDataSet.Rows(0).Item("PS_ID"), Integer)
+                RetValue = CType(GetPSIDDataTable.Rows(0).Item("PS_ID"), Integer)
             Else
                 Throw New MandateNoNotFoundException("EvnenexSQLConnector: Mandanten-Nr.: " & _MandateNo.ToString & " existiert nicht.")
             End If

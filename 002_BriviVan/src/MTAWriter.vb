@@ -42,8 +42,8 @@ Public Class MTAWriter
     ''' Accepts a mandate number from 1 to 99999 and a fiscal-year start month from 1 to 12. Any
     ''' other value throws before a field is set.
     ''' </summary>
-    Public Sub New(ByVal MandanteNo As Integer, ByVal FiscalYearBeginMonth As Integer, ByVal BookingKeyEncodings As dtsEvnenex.tabBookingKeyEncodingDataTable)
-        If MandanteNo < 1 Or MandanteNo > 99999 Then
+    Public Sub New(ByVal MandateNo As Integer, ByVal FiscalYearBeginMonth As Integer, ByVal BookingKeyEncodings As dtsEvnenex.tabBookingKeyEncodingDataTable)
+        If MandateNo < 1 Or MandateNo > 99999 Then
             Throw New ArgumentException("Mandaten-Nr. außerhalb des zulässigen Bereiches")
         End If
 
@@ -51,7 +51,7 @@ Public Class MTAWriter
             Throw New ArgumentException("Monat für den Beginn des Wirtschaftsjahres liegt außerhalb des zulässigen Bereiches.")
         End If
 
-        Me._MandateNo = MandanteNo
+        Me._MandateNo = MandateNo
         Me._FiscalYearBeginMonth = FiscalYearBeginMonth
         Me._BookingKeyEncodings = BookingKeyEncodings
 
@@ -444,21 +444,21 @@ Public Class MTAWriter
                 End If
                 ' One non-blank address field is enough to write the whole address block. Blank
                 ' fields are then written as empty values.
-                Dim WroteAddress As Boolean = False
+                Dim HasAddress As Boolean = False
                 If d.ZIPCode.Trim.Length > 0 Then
-                    WroteAddress = True
+                    HasAddress = True
                 End If
                 If d.Street.Trim.Length > 0 Then
-                    WroteAddress = True
+                    HasAddress = True
                 End If
                 If d.City.Trim.Length > 0 Then
-                    WroteAddress = True
+                    HasAddress = True
                 End If
                 If d.CountryCodeIsoII.Trim.Length > 0 Then
-                    WroteAddress = True
+                    HasAddress = True
                 End If
 
-                If WroteAddress Then
+                If HasAddress Then
                     wrt.WriteLine("  [poAnschrift]")
                     wrt.WriteLine("    plAdrTyp=1")
                     wrt.WriteLine("    psPLZ=" + d.ZIPCode)
@@ -537,21 +537,21 @@ Public Class MTAWriter
                     wrt.WriteLine("  psUStIdfk=" + d.SalesTaxIdentNo)
                 End If
 
-                Dim WroteAddress As Boolean = False
+                Dim HasAddress As Boolean = False
                 If d.ZIPCode.Trim.Length > 0 Then
-                    WroteAddress = True
+                    HasAddress = True
                 End If
                 If d.Street.Trim.Length > 0 Then
-                    WroteAddress = True
+                    HasAddress = True
                 End If
                 If d.City.Trim.Length > 0 Then
-                    WroteAddress = True
+                    HasAddress = True
                 End If
                 If d.CountryCodeIsoII.Trim.Length > 0 Then
-                    WroteAddress = True
+                    HasAddress = True
                 End If
 
-                If WroteAddress Then
+                If HasAddress Then
                     wrt.WriteLine("  [poAnschrift]")
                     wrt.WriteLine("    plAdrTyp=1")
                     wrt.WriteLine("    psPLZ=" + d.ZIPCode)
@@ -602,7 +602,7 @@ Public Class MTAWriter
                 End If
 
                 ' The amount is compared as a Double against the upper limit.
-                If CType(b.Amount, Double) > 999999999999.99 Then
+                If b.Amount > 999999999999.99 Then
                     Throw New ApplicationException(ErrPref + "Buchungsbetrag ist ungültig. Der Buchungsbetrag darf nicht größer als 999 999 999 999,99 sein.")
                 End If
 
