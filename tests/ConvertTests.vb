@@ -43,8 +43,8 @@ Public Class ConvertTests
     ''' The Convert button's steps: validation, file type, payment date, conversion.
     ''' </summary>
     Private Function Convert(ParamArray lines() As String) As ConversionResult
-        Assert.Equal(-1, _Base.GeneralSettings.Validate(ValdiationLevels.Convert).MessageID)
-        Assert.Equal(-1, _Base.Session.Validate(ValdiationLevels.Convert).MessageID)
+        Assert.Equal(-1, _Base.GeneralSettings.Validate(ValidationLevels.Convert).MessageID)
+        Assert.Equal(-1, _Base.Session.Validate(ValidationLevels.Convert).MessageID)
         Dim fileName As String = Path.Combine(Folder("Import"), "avis.csv")
         File.WriteAllLines(fileName, lines, Encoding.UTF8)
         Dim info As FileInfo = _Base.Session.GetFileInfo(fileName)
@@ -65,20 +65,20 @@ Public Class ConvertTests
         _Base.GeneralSettings.EncryptCredentials()
 
         Assert.False(_Base.GeneralSettings.TestSQLConnection(True))
-        Assert.Equal(325, _Base.GeneralSettings.Validate(ValdiationLevels.Convert).MessageID)
+        Assert.Equal(325, _Base.GeneralSettings.Validate(ValidationLevels.Convert).MessageID)
     End Sub
 
     <Fact>
     Public Sub LicenceDateWithin90DaysGives336AndAPastOneGives337()
         Dim row As dtsBase.tabGeneralSettingsRow = _Base.GeneralSettings.GeneralSettingsRow
         row.LicenceLimitDate = Today.AddDays(10)
-        Dim soon = _Base.GeneralSettings.Validate(ValdiationLevels.Convert)
+        Dim soon = _Base.GeneralSettings.Validate(ValidationLevels.Convert)
         Assert.Equal(336, soon.MessageID)
         Assert.Equal({Today.AddDays(10).ToString("dd.MM.yyyy")}, soon.MsgParams)
 
         row.LicenceLimitDate = Today.AddDays(-10)
 
-        Assert.Equal(337, _Base.GeneralSettings.Validate(ValdiationLevels.Convert).MessageID)
+        Assert.Equal(337, _Base.GeneralSettings.Validate(ValidationLevels.Convert).MessageID)
     End Sub
 
     <Fact>

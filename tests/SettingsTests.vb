@@ -24,7 +24,7 @@ Public Class SettingsTests
         Assert.Equal(248, check("ProtocolPath", Path.Combine(DataFolder, "fehlt")).MessageID)
         Assert.Equal(-1, check("ProtocolPath", DataFolder).MessageID)
         ' A new mandate's paths are empty, so it can't be converted yet.
-        Assert.Equal(140, settings.Validate(ValdiationLevels.Convert).MessageID)
+        Assert.Equal(140, settings.Validate(ValidationLevels.Convert).MessageID)
     End Sub
 
     <Fact>
@@ -51,7 +51,7 @@ Public Class SettingsTests
         Dim row As DataRow = settings.AssistancePartnerSettingsRow
         Dim check = Function(column As String, text As String) settings.Validate(BoundTextBox(row, column, text), Nothing, False)
 
-        Assert.Equal(293, settings.Validate(ValdiationLevels.Convert).MessageID)
+        Assert.Equal(293, settings.Validate(ValidationLevels.Convert).MessageID)
         Assert.Equal(331, check("DebtorAccount", "-1").MessageID)
         Assert.Equal(-1, check("DebtorAccount", "0").MessageID)
         Assert.Equal(294, check("SettlementAccount", "0").MessageID)
@@ -78,7 +78,7 @@ Public Class SettingsTests
         Dim row As DataRow = settings.GeneralSettingsRow
         Dim check = Function(column As String, text As String) settings.Validate(BoundTextBox(row, column, text), Nothing, False).MessageID
 
-        Assert.Equal(140, settings.Validate(ValdiationLevels.Edit).MessageID)
+        Assert.Equal(140, settings.Validate(ValidationLevels.Edit).MessageID)
         Assert.Equal(313, check("SQLUserName", ""))
         Assert.Equal(314, check("SQLPassword", " "))
         Assert.Equal(315, check("SQLServerName", ""))

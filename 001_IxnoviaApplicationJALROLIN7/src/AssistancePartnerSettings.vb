@@ -101,7 +101,7 @@ Friend Class AssistancePartnerSettings
 
 #Region "Public Methods"
 
-    Friend Function Validate(level As ValdiationLevels) As Base.ValidateResult
+    Friend Function Validate(level As ValidationLevels) As Base.ValidateResult
         'Purpose   : Validiert alle Felder der Session.
         'Inputs    : level (ValidationLevels) - Die Stufe, auf der validiert werden soll
         'Liefert   : Ergebnis (Base.ValidateResult) - ErrorMessage etc.

@@ -29,7 +29,7 @@ End Enum
 ''' <summary>
 ''' How much a Validate call checks: while editing, or everything before a conversion.
 ''' </summary>
-Friend Enum ValdiationLevels
+Friend Enum ValidationLevels
     Edit
     Convert
 End Enum

@@ -171,7 +171,7 @@ Friend Class GeneralSettings
     ''' A field error stops the loop at the first bad column and is reported as message 140. Only
     ''' level Convert, with all fields passing, tests the connection and then the licence date.
     ''' </summary>
-    Friend Function Validate(ByVal level As ValdiationLevels) As Base.ValidateResult
+    Friend Function Validate(ByVal level As ValidationLevels) As Base.ValidateResult
         Dim vr As New Base.ValidateResult()
         vr.MessageID = -1
         vr.MsgParams = New String() {}
@@ -194,7 +194,7 @@ Friend Class GeneralSettings
             vr.MessageID = 140
         End If
 
-        If level = ValdiationLevels.Convert AndAlso Not (valid) Then
+        If level = ValidationLevels.Convert AndAlso Not (valid) Then
             ' If the connection fails (325), the licence checks are skipped.
             If Not TestSQLConnection(True) Then
                 vr.MessageID = 325

@@ -83,7 +83,7 @@ Friend Class MandateSettings
     ''' Checks every column of the row. Any failure only sets MessageID 140; the field name and
     ''' parameters of the failing check are not passed on.
     ''' </summary>
-    Friend Function Validate(level As ValdiationLevels) As Base.ValidateResult
+    Friend Function Validate(level As ValidationLevels) As Base.ValidateResult
         Dim result As New Base.ValidateResult
         Dim actSchluessel As String
         result.MessageID = -1

@@ -792,14 +792,14 @@ Friend Class Session
         End If
     End Sub
 
-    Friend Function Validate(ByVal level As ValdiationLevels) As Base.ValidateResult
+    Friend Function Validate(ByVal level As ValidationLevels) As Base.ValidateResult
         Dim result As Base.ValidateResult = New Base.ValidateResult
         result.MessageID = -1
         result.InvalidFieldName = ""
         result.LogicObject = Nothing
         ' Only the Convert level checks anything; other levels return the empty result with
         ' MessageID -1.
-        If level = ValdiationLevels.Convert Then
+        If level = ValidationLevels.Convert Then
             result = MandateSettings.Validate(level)
             ' MessageID -1 means valid; partner settings are checked only when the mandate
             ' settings passed, so the first problem found is returned.

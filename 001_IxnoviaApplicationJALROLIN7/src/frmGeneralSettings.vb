@@ -82,7 +82,7 @@ Friend Class frmGeneralSettings
     Private Sub ButtonTestSQLConnection_Click(sender As Object, e As EventArgs) Handles ButtonTestSQLConnection.Click
         ' A MessageID of -1 means valid. The connection is only tested when the whole object
         ' passes Edit-level validation.
-        If _GeneralSettings.Validate(ValdiationLevels.Edit).MessageID <> -1 Then
+        If _GeneralSettings.Validate(ValidationLevels.Edit).MessageID <> -1 Then
             _Messenger.Message(322).Show()
         Else
             Try
@@ -186,7 +186,7 @@ Friend Class frmGeneralSettings
         End If
 
         If isValid = True Then
-            error_MessageID = _GeneralSettings.Validate(ValdiationLevels.Edit).MessageID
+            error_MessageID = _GeneralSettings.Validate(ValidationLevels.Edit).MessageID
         End If
         Return error_MessageID
     End Function

@@ -230,7 +230,7 @@ Public Class frmMain
 		Dim importFileInfo As FileInfo = Nothing
 
 		'### validation (at Base, Session)
-		validationResult = _Base.GeneralSettings.Validate(ValdiationLevels.Convert)
+		validationResult = _Base.GeneralSettings.Validate(ValidationLevels.Convert)
 
 		' A MessageID of -1 means the settings passed validation.
 		If validationResult.MessageID <> -1 Then
@@ -246,7 +246,7 @@ Public Class frmMain
 		End If
 
 		If valid Then
-			validationResult = _Session.Validate(ValdiationLevels.Convert)
+			validationResult = _Session.Validate(ValidationLevels.Convert)
 
 			If validationResult.MessageID <> -1 Then
 				valid = False
