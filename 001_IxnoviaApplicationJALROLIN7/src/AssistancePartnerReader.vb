@@ -81,7 +81,7 @@ Friend Class AssistancePartnerReader
         ' fileInfoOnly limits reading to the first 10 lines and suppresses the final parse error.
         Dim statement As New Statement(fullfilename)
         Dim lineNumber As Integer
-        Dim isDataValid As Boolean = True
+        Dim isDataInvalid As Boolean = True
         Dim headerFailed As Boolean = False
 
         Dim myStream As IO.StreamReader = Nothing
@@ -89,9 +89,9 @@ Friend Class AssistancePartnerReader
             myStream = New IO.StreamReader(fullfilename, System.Text.Encoding.UTF8)
             Dim ar As List(Of String)
             Do While Not myStream.EndOfStream
-                ' isDataValid is True while a check has failed, and each passed check sets it back
+                ' isDataInvalid is True while a check has failed, and each passed check sets it back
                 ' to False. It is reset for every line.
-                isDataValid = False
+                isDataInvalid = False
                 Dim lineData As String = myStream.ReadLine()
                 lineNumber += 1
                 If lineNumber = 1 Then
@@ -104,9 +104,9 @@ Friend Class AssistancePartnerReader
                     ' The header needs at least 8 fields. Only fields 2 (number), 3 (date) and 4
                     ' (total) are used.
                     If ar.Count <= 7 Then
-                        isDataValid = True
+                        isDataInvalid = True
                     Else
-                        isDataValid = True
+                        isDataInvalid = True
                         'Rechnungsnummer
                         Dim input As String = ar(2).Trim
                         If input.Length > 0 Then
@@ -118,29 +118,29 @@ Friend Class AssistancePartnerReader
                                     ' The number must be greater than zero. It is stored at once,
                                     ' so it stays set even when the date or total fails.
                                     If newStatementNumber > 0L Then
-                                        isDataValid = False
+                                        isDataInvalid = False
                                         statement.Number = newStatementNumber.ToString
                                     End If
                                 End If
                             End If
                         End If
                         'Kontoauszug Datum
-                        If isDataValid = False Then
-                            isDataValid = True
+                        If isDataInvalid = False Then
+                            isDataInvalid = True
                             If Date.TryParse(ar(3), newStatementDate) Then
                                 If newStatementDate >= Convert.ToDateTime("01.01.2023") Then 'Payment field is updated for payments after 01.2023
-                                    isDataValid = False
+                                    isDataInvalid = False
                                 End If
                             End If
                         End If
                         'Gesamtbetrag
-                        If isDataValid = False Then
-                            isDataValid = True
+                        If isDataInvalid = False Then
+                            isDataInvalid = True
                             ' The total is parsed with the current culture and must be nonzero.
                             ' Negative totals pass.
                             If Decimal.TryParse(ar(4), newTotalAmount) Then
                                 If newTotalAmount <> 0D Then
-                                    isDataValid = False
+                                    isDataInvalid = False
                                 End If
                             End If
                         End If
@@ -148,8 +148,8 @@ Friend Class AssistancePartnerReader
                     ' Date and total are taken only when all three header checks pass. A failed
                     ' header does not stop reading; a failed date or total after a valid number
                     ' fails a full read at its end.
-                    headerFailed = isDataValid AndAlso newStatementNumber > 0
-                    If isDataValid = False Then
+                    headerFailed = isDataInvalid AndAlso newStatementNumber > 0
+                    If isDataInvalid = False Then
                         statement.Number = newStatementNumber.ToString
                         statement.Date = newStatementDate
                         statement.TotalAmount = newTotalAmount
@@ -169,35 +169,35 @@ Friend Class AssistancePartnerReader
                     If ar.Count < 8 Then
                     ElseIf ar(0) <> "1" Then
                     Else
-                        isDataValid = True
+                        isDataInvalid = True
                         'Item offener Posten nr.
                         If Integer.TryParse(ar(1), newItemOpenItemNumber) Then
                             If newItemOpenItemNumber > 0 Then
-                                isDataValid = False
+                                isDataInvalid = False
                             End If
                         End If
                         'Item amount
-                        If isDataValid = False Then
-                            isDataValid = True
+                        If isDataInvalid = False Then
+                            isDataInvalid = True
                             ' The amount must be strictly positive. Zero or a negative amount
                             ' fails the line.
                             If Decimal.TryParse(ar(2), newItemAmount) Then
                                 If newItemAmount > 0D Then
-                                    isDataValid = False
+                                    isDataInvalid = False
                                 End If
                             End If
                         End If
-                        If isDataValid = False Then
+                        If isDataInvalid = False Then
                             ' The description is taken unchecked and may be empty.
                             newItemDescription = ar(4)
                         End If
-                        If isDataValid = False Then
-                            isDataValid = True
+                        If isDataInvalid = False Then
+                            isDataInvalid = True
                             If Date.TryParse(ar(7), newItemDate) Then
                                 ' Nothing for a Date is Date.MinValue, so only a parsed minimum
                                 ' date fails here.
                                 If newItemDate <> Nothing Then
-                                    isDataValid = False
+                                    isDataInvalid = False
                                 End If
                             End If
                         End If
@@ -205,7 +205,7 @@ Friend Class AssistancePartnerReader
 
                         ' The first failing item line ends reading. Items added before it are
                         ' kept.
-                        If isDataValid Then
+                        If isDataInvalid Then
                             Exit Do
                         End If
                         Dim newItem As New StatementItem(statement)
@@ -225,7 +225,7 @@ Friend Class AssistancePartnerReader
             ' Only a full read throws, naming the header line or the line where reading stopped. In
             ' probe mode the partial statement is returned.
             If fileInfoOnly = False Then
-                If isDataValid Or headerFailed Then
+                If isDataInvalid Or headerFailed Then
                     Throw New ApplicationException("Fehler beim Auslesen der Assistance-Partner CSV -Datei, Zeile:  " & If(headerFailed, 1, lineNumber).ToString)
                 End If
             End If

@@ -32,7 +32,7 @@ Friend Class AssistancePartnerSettings
         ' These bounds and the -1 message are placeholders only. Each account case in
         ' Validate(fieldName, value) overwrites them before use.
         With AccountValidator
-            .GeneralMessage = -1
+            .GeneralMessage = GlobalConstants.MessageIDNone
             .BasicType = GetType(Integer)
             .LowerBound = 1
             .UpperBound = 9999999999L
@@ -106,12 +106,12 @@ Friend Class AssistancePartnerSettings
         'Inputs    : level (ValidationLevels) - Die Stufe, auf der validiert werden soll
         'Liefert   : Ergebnis (Base.ValidateResult) - ErrorMessage etc.
 
-        Dim Result As Base.ValidateResult = New Base.ValidateResult With {.MessageID = -1, .MsgParams = New String() {}, .InvalidFieldName = "", .LogicObject = Me}
+        Dim Result As Base.ValidateResult = New Base.ValidateResult With {.MessageID = GlobalConstants.MessageIDNone, .MsgParams = New String() {}, .InvalidFieldName = "", .LogicObject = Me}
 
         For Each col As DataColumn In Session.DataSet.tabAssistancePartnerSettings.Columns
             ' Only a combined message 293 is reported here. The per-field message IDs and
             ' parameters are discarded.
-            If Validate(col.ColumnName, AssistancePartnerSettingsRow(col.ColumnName).ToString).MessageID <> -1 Then
+            If Validate(col.ColumnName, AssistancePartnerSettingsRow(col.ColumnName).ToString).MessageID <> GlobalConstants.MessageIDNone Then
                 Result.MessageID = 293
             End If
         Next
@@ -132,7 +132,7 @@ Friend Class AssistancePartnerSettings
         '            showMsg (Boolean) - Über True kann gleichzeitig die Fehlermeldung angezeigt werden.
         'Liefert   : Ergebnis (Base.ValidateResult) - ErrorMessage etc.
 
-        Dim Result As Base.ValidateResult = New Base.ValidateResult With {.MessageID = -1, .MsgParams = New String() {}, .InvalidFieldName = "", .LogicObject = Me}
+        Dim Result As Base.ValidateResult = New Base.ValidateResult With {.MessageID = GlobalConstants.MessageIDNone, .MsgParams = New String() {}, .InvalidFieldName = "", .LogicObject = Me}
         Dim CanBeValidated As Boolean = False
         Dim value As String = ""
         Dim InvalidDataMessage As String = ""
@@ -188,7 +188,7 @@ Friend Class AssistancePartnerSettings
         'Inputs    : fieldName (String) - Feldname.
         '            value (String) - Zu validierender Wert
         'Liefert   : Ergebnis (Base.ValidateResult) - ErrorMessage etc.
-        Dim MessageID As Integer = -1
+        Dim MessageID As Integer = GlobalConstants.MessageIDNone
         Dim MsgParams As String() = New String() {}
 
         ' AccountValidator is one shared instance. Every account case must set its own
@@ -224,7 +224,7 @@ Friend Class AssistancePartnerSettings
                     ' Conversion only happens after the validator accepted 1..99999999, which
                     ' fits in Int32 (max 2147483647).
                     Dim r = IsAccountDuplicate(fieldName, Convert.ToInt32(value))
-                    If r.MessageID <> -1 Then
+                    If r.MessageID <> GlobalConstants.MessageIDNone Then
                         MessageID = r.MessageID
                         MsgParams = r.MsgParams
                     End If
@@ -246,7 +246,7 @@ Friend Class AssistancePartnerSettings
                     MsgParams = {AccountValidator.LowerBound.ToString, AccountValidator.UpperBound.ToString}
                 Else
                     Dim r = IsAccountDuplicate(fieldName, Convert.ToInt32(value))
-                    If r.MessageID <> -1 Then
+                    If r.MessageID <> GlobalConstants.MessageIDNone Then
                         MessageID = r.MessageID
                         MsgParams = r.MsgParams
                     End If
@@ -263,7 +263,7 @@ Friend Class AssistancePartnerSettings
                     MsgParams = {AccountValidator.LowerBound.ToString, AccountValidator.UpperBound.ToString}
                 Else
                     Dim r = IsAccountDuplicate(fieldName, Convert.ToInt32(value))
-                    If r.MessageID <> -1 Then
+                    If r.MessageID <> GlobalConstants.MessageIDNone Then
                         MessageID = r.MessageID
                         MsgParams = r.MsgParams
                     End If
@@ -274,7 +274,7 @@ Friend Class AssistancePartnerSettings
                     ' Bounds are formatted with two decimals for the message, e.g. 0 -> "0.00"
                     ' and 20 -> "20.00". The decimal and group separators follow the current
                     ' culture.
-                    MsgParams = {MaxOPItemDifferenceAmountValidator.LowerBound.ToString("###,###,##0.00"), MaxOPItemDifferenceAmountValidator.UpperBound.ToString("###,###,##0.00")}
+                    MsgParams = {MaxOPItemDifferenceAmountValidator.LowerBound.ToString(GlobalConstants.AmountFormat), MaxOPItemDifferenceAmountValidator.UpperBound.ToString(GlobalConstants.AmountFormat)}
                 End If
             Case Else
                 ' Every column of tabAssistancePartnerSettings must have a case here. The
@@ -288,7 +288,7 @@ Friend Class AssistancePartnerSettings
 
     Private Function IsAccountDuplicate(accountName As String, accountNo As Long) As Base.ValidateResult
 
-        Dim Result As Base.ValidateResult = New Base.ValidateResult With {.MessageID = -1, .MsgParams = New String() {}}
+        Dim Result As Base.ValidateResult = New Base.ValidateResult With {.MessageID = GlobalConstants.MessageIDNone, .MsgParams = New String() {}}
 
         ' Zero is never treated as a duplicate, so several empty (0) accounts can coexist.
         If accountNo > 0 Then

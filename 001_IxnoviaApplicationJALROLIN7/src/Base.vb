@@ -103,7 +103,7 @@ Friend Class Base
 
         'Default-Meldungsdatei 
         messageFileName = My.Application.Info.DirectoryPath & _
-                            "\JALROLIN-7Msgs.xml"
+                            "\" & GlobalConstants.MessageFileName
 
         'Festlegen der Defaults.
         If Not System.IO.File.Exists(messageFileName) Then
@@ -136,12 +136,11 @@ Friend Class Base
 
             _DataSet = New dtsBase
 
-            ' The version string must match the one CreateDatabase writes into tabDataBaseVersion.
-            ' Change both together.
-            _XMLDBManager = New ixnoviaUniversal.xmlDBManager("Software\ixnovia\JALROLIN-7\Settings", _
+            ' The version must match the one CreateDatabase writes into tabDataBaseVersion.
+            _XMLDBManager = New ixnoviaUniversal.xmlDBManager(GlobalConstants.RegistryPath, _
                                                              _DataSet, _
-                                                             "JALROLIN-7Database.xml", _
-                                                             "23.12.1", _
+                                                             GlobalConstants.DataBaseFileName, _
+                                                             GlobalConstants.RequiredDataBaseVersion, _
                                                              Me.LockFileName, _
                                                              New ixnoviaUniversal.xmlDBManager.ExternalDBCreate(AddressOf CreateDatabase), _
                                                              New ixnoviaUniversal.xmlDBManager.ExternalDBUpdater(AddressOf UpdateDataBase))
@@ -194,7 +193,7 @@ Friend Class Base
         _IsInitialized = True
 
         ' -1 tells listeners that the database is loaded but no mandate is open.
-        RaiseEvent SessionChanged(-1)
+        RaiseEvent SessionChanged(GlobalConstants.MandateIDNone)
 
     End Sub
 
@@ -312,9 +311,7 @@ Friend Class Base
         Get
 
             ' This is the same lock file name that Init hands to xmlDBManager.
-            Const LOCK_FILE_NAME As String = "JALROLIN-7DataLock.XML"
-
-            Return LOCK_FILE_NAME
+            Return GlobalConstants.LockFileName
 
         End Get
     End Property
@@ -397,7 +394,7 @@ Friend Class Base
             For Each tableRow As dtsBase.tabMandateListRow In _DataSet.tabMandateList.Rows
                 ' The -1 row follows the "no mandate" convention used by SessionChanged and
                 ' LastUsedMandateID.
-                If tableRow.MandateID <> -1 Then
+                If tableRow.MandateID <> GlobalConstants.MandateIDNone Then
                     newRow = myTable.NewRow
                     newRow.Item("MandateID") = tableRow.MandateID
                     newRow.Item("Entry") = tableRow.MandateName & " (" & tableRow.MandateNo.ToString & ")"
@@ -461,7 +458,7 @@ Friend Class Base
     ''' <remarks></remarks>
     Friend ReadOnly Property ProductName() As String
         Get
-            Return System.Convert.ToString("JALROLIN-7: Addison:Akte <-> Avise")
+            Return "JALROLIN-7: Addison:Akte <-> Avise"
         End Get
     End Property
 
@@ -473,7 +470,7 @@ Friend Class Base
     ''' <remarks></remarks>
     Friend ReadOnly Property SerialNo() As String
         Get
-            Return System.Convert.ToString("035032")
+            Return "035032"
         End Get
     End Property
 
@@ -515,7 +512,7 @@ Friend Class Base
     ''' <remarks></remarks>
     Friend Function AddMandate(ByVal mandateName As String) As Integer
 
-        Dim retValue As Integer = -1
+        Dim retValue As Integer = GlobalConstants.MandateIDNone
         ' This is the number used when the list is empty.
         Dim mandateNo As Integer = 1
 
@@ -585,8 +582,6 @@ Friend Class Base
         'Die Session wird unbrauchbar 
         Session.Dispose()
         Session = Nothing
-
-        Session = Nothing
         GC.Collect()
 
         'Jetzt kann der Mandantendatensatz gelöscht werden.
@@ -599,7 +594,7 @@ Friend Class Base
         RaiseEvent MandateDeleted(mandateID)
 
         Session = Nothing
-        RaiseEvent SessionChanged(-1)
+        RaiseEvent SessionChanged(GlobalConstants.MandateIDNone)
 
     End Sub
 
@@ -611,7 +606,7 @@ Friend Class Base
 
         Dim newSession As Session = Nothing
         Dim startedWithAProgressBar As Boolean = False
-        Dim startIxnoviaUniversal As Boolean = True
+        Dim enableProgressForms As Boolean = True
         Dim frm As frmSessionChanging = Nothing
 
         ' This is raised before any work, even when creating the session later fails.
@@ -632,7 +627,7 @@ Friend Class Base
                 ' shown. On the first load there is no waiting window.
                 Session.EnableProgressForms = False
                 startedWithAProgressBar = True
-                startIxnoviaUniversal = False
+                enableProgressForms = False
             End If
 
             If startedWithAProgressBar Then
@@ -643,13 +638,13 @@ Friend Class Base
             'Es gibt schon eine Session?
             If Session IsNot Nothing Then
                 startedWithAProgressBar = True
-                startIxnoviaUniversal = False
+                enableProgressForms = False
             End If
 
             ' The new session is built while the old one is still open. The old one is saved and
             ' disposed only after construction succeeds, so a failure here leaves the old session
             ' in place.
-            newSession = New Session(Me, "Software\ixnovia\JALROLIN-7\Settings", mandateID, startIxnoviaUniversal)
+            newSession = New Session(Me, GlobalConstants.RegistryPath, mandateID, enableProgressForms)
 
             If Session IsNot Nothing Then
                 ' The old session is saved before it is disposed, so its data is not lost on the
@@ -659,7 +654,6 @@ Friend Class Base
                 Session = Nothing
             End If
 
-            Session = newSession
             Session = newSession
             ' The handler is attached once per session, matching the removal before the switch.
             AddHandler Session.MandateSettingsChanged, AddressOf Session_MandateSettingsChanged
@@ -707,7 +701,6 @@ Friend Class Base
                 If Session IsNot Nothing Then
                     Session.Dispose()
                     Session = Nothing
-                    Session = Nothing
                 End If
                 Throw ex
             ElseIf Session IsNot Nothing Then
@@ -743,7 +736,7 @@ Friend Class Base
         '---------------
         datBaseVersionTable.Clear()
         ' This must equal the version Init passes to xmlDBManager.
-        datBaseVersionTable.AddtabDataBaseVersionRow("23.12.1")
+        datBaseVersionTable.AddtabDataBaseVersionRow(GlobalConstants.RequiredDataBaseVersion)
         datBaseVersionTable.AcceptChanges()
 
         'GeneralSettings
@@ -757,7 +750,7 @@ Friend Class Base
         newRow.SQLServerTimeout = 15
         newRow.SQLServerPort = 0
         ' -1 means no mandate was used yet.
-        newRow.LastUsedMandateID = -1
+        newRow.LastUsedMandateID = GlobalConstants.MandateIDNone
         newRow.MaxMandates = 1
         ' The licence limit is three years and one day after the creation date.
         newRow.LicenceLimitDate = Now.Date.AddYears(3).AddDays(1)
@@ -851,7 +844,7 @@ Friend Class Base
         If doSave Then
 
             ' When no session is open, -1 is stored as the last used mandate.
-            Dim currentMandateID As Integer = -1
+            Dim currentMandateID As Integer = GlobalConstants.MandateIDNone
 
             If Not Session Is Nothing Then currentMandateID = Session.MandateID
 

@@ -225,7 +225,7 @@ Friend Class GeneralSettings
     Friend Function Validate(ByVal control As Control, ByVal errorProvider As System.Windows.Forms.ErrorProvider, ByVal showMsg As Boolean) As Base.ValidateResult
 
         Dim vr As New Base.ValidateResult()
-        vr.MessageID = -1
+        vr.MessageID = GlobalConstants.MessageIDNone
         vr.MsgParams = New String() {}
         vr.InvalidFieldName = ""
         vr.LogicObject = Me
@@ -271,7 +271,7 @@ Friend Class GeneralSettings
     ''' </summary>
     Private Function Validate(ByVal fieldName As String, ByVal value As String) As Base.ValidateResult
 
-        Dim vr As Integer = -1
+        Dim vr As Integer = GlobalConstants.MessageIDNone
         Dim msgParams() As String = {}
 
         Select Case fieldName

@@ -85,8 +85,8 @@ Friend Class MandateSettings
     ''' </summary>
     Friend Function Validate(level As ValidationLevels) As Base.ValidateResult
         Dim result As New Base.ValidateResult
-        Dim actSchluessel As String
-        result.MessageID = -1
+        Dim actValue As String
+        result.MessageID = GlobalConstants.MessageIDNone
         result.MsgParams = {}
         result.InvalidFieldName = ""
         result.LogicObject = Me
@@ -94,9 +94,9 @@ Friend Class MandateSettings
         ' loop throws ArgumentException.
         For Each col As Data.DataColumn In Me.Session.DataSet.tabMandateSettings.Columns
             ' DBNull converts to "", so a null column is validated as empty input.
-            actSchluessel = MandateSettingsRow(col.ColumnName).ToString
-            Dim validateResult As Base.ValidateResult = Me.Validate(col.ColumnName, actSchluessel)
-            If validateResult.MessageID <> -1 Then result.MessageID = 140
+            actValue = MandateSettingsRow(col.ColumnName).ToString
+            Dim validateResult As Base.ValidateResult = Me.Validate(col.ColumnName, actValue)
+            If validateResult.MessageID <> GlobalConstants.MessageIDNone Then result.MessageID = 140
         Next
         Return result
     End Function
@@ -107,7 +107,7 @@ Friend Class MandateSettings
     ''' </summary>
     Friend Function Validate(control As Windows.Forms.Control, errorProvider As Windows.Forms.ErrorProvider, showMsg As Boolean) As Base.ValidateResult
         Dim result As New Base.ValidateResult
-        result.MessageID = -1
+        result.MessageID = GlobalConstants.MessageIDNone
         result.MsgParams = {}
         result.InvalidFieldName = ""
         result.LogicObject = Me
@@ -157,7 +157,7 @@ Friend Class MandateSettings
     End Function
 
     Private Function Validate(fieldName As String, value As String) As Base.ValidateResult
-        Dim message As Integer = -1
+        Dim message As Integer = GlobalConstants.MessageIDNone
         Dim msgParams() As String = {}
         Select Case fieldName
             Case "MandateID"

@@ -20,7 +20,7 @@ Friend Class Session
     Private _DataSet As dtsSession = Nothing
     Private _Base As Base = Nothing
     Private _Messenger As ixnoviaUniversal.Messenger = Nothing
-    Private _MandateID As Integer = -1
+    Private _MandateID As Integer = GlobalConstants.MandateIDNone
     Private _MandateSettings As MandateSettings = Nothing
     Private _AssistancePartnerSettings As AssistancePartnerSettings = Nothing
     Private _Log As Log = Nothing
@@ -181,7 +181,7 @@ Friend Class Session
         Log.Clear()
         ' The protocol file name is fixed before any step so that it is returned even when the
         ' conversion fails.
-        Dim protocollFileName As String = Log.GetLogFileName(fileInfo.FileName, MandateSettings.MandateSettingsRow.ProtocolPath)
+        Dim protocolFileName As String = Log.GetLogFileName(fileInfo.FileName, MandateSettings.MandateSettingsRow.ProtocolPath)
         Dim success As Boolean = True
         Dim failure As Boolean = False
         DataSet.AcceptChanges()
@@ -298,11 +298,11 @@ Friend Class Session
             ' always returned; the protocol file is written only when it has entries.
             Try
                 If fProgress IsNot Nothing Then fProgress.Close()
-                If Log.HasLogEntries Then Log.LogToFile(protocollFileName)
+                If Log.HasLogEntries Then Log.LogToFile(protocolFileName)
             Catch ex As Exception
             End Try
         End Try
-        Return New ConversionResult(conversionStatus, protocollFileName)
+        Return New ConversionResult(conversionStatus, protocolFileName)
     End Function
 
     Friend Function GetFileInfo(ByVal fullFileName As String) As FileInfo
@@ -337,13 +337,13 @@ Friend Class Session
                     ' WriteMTAFile checks the settlement balance against.
                     fileInfo.RealTotalAmount = realSum
                     If realDifference <> 0 Then
-                        Dim msg As String = "Der Zahlbetrag der Abrechnungsdatei " & result.TotalAmount.ToString("###,###,##0.00") & " EUR weicht von der Summe der Einzelzahlungen " & realSum.ToString("###,###,##0.00") & " EUR ab."
+                        Dim msg As String = "Der Zahlbetrag der Abrechnungsdatei " & result.TotalAmount.ToString(GlobalConstants.AmountFormat) & " EUR weicht von der Summe der Einzelzahlungen " & realSum.ToString(GlobalConstants.AmountFormat) & " EUR ab."
                         If realDifference > 0 Then
                             msg &= vbNewLine & "Die Differenz (Unterzahlung)"
                         Else
                             msg &= vbNewLine & "Die Differenz (Überzahlung)"
                         End If
-                        msg &= " beträgt " & Math.Abs(realDifference).ToString("###,###,##0.00") & " EUR."
+                        msg &= " beträgt " & Math.Abs(realDifference).ToString(GlobalConstants.AmountFormat) & " EUR."
                         Log.AddLogEntry(ErrorLogLevel.Warning, msg)
                     End If
                 Else
@@ -353,10 +353,10 @@ Friend Class Session
         Return result
     End Function
 
-    Private Function MappStatementToOpenItems(ByVal statetement As Statement, ByVal openItems As List(Of OPItem), ByVal maxOpDiffAmount As Decimal) As MappResult
+    Private Function MappStatementToOpenItems(ByVal statement As Statement, ByVal openItems As List(Of OPItem), ByVal maxOpDiffAmount As Decimal) As MappResult
         Dim result As MappResult = Nothing
         Dim mapper As OPMapper = New OPMapper
-        result = mapper.Map(statetement, openItems, VoucherNoCompareDirection.Complete, maxOpDiffAmount)
+        result = mapper.Map(statement, openItems, VoucherNoCompareDirection.Complete, maxOpDiffAmount)
         If result Is Nothing OrElse result.Mappings Is Nothing OrElse result.Mappings.Count = 0 Then
             Log.AddLogEntry(ErrorLogLevel.Failure, "Es konnte keine einzige Zahlung aus dem Abrechnugsbericht einem offenen Posten zugeordnet werden!" & vbNewLine & "Prüfen Sie, ob die offenen Posten in die Addison:Akte eingelesen wurden!")
         End If
@@ -366,14 +366,14 @@ Friend Class Session
 
     Private Sub AddUnmappedPaymentsToLog(ByVal mappInfo As MappResult)
         ' A payment counts as unmatched when its open item list is Nothing or empty.
-        Dim unmappedID As IEnumerable(Of MapItem) = mappInfo.Mappings.Where(Function(mapping) mapping.OPItems Is Nothing OrElse Not mapping.OPItems.Any)
-        Dim unmappedItems As List(Of StatementItem) = unmappedID.Select(Function(mapping) mapping.StatementItem).ToList
+        Dim unmappedMappings As IEnumerable(Of MapItem) = mappInfo.Mappings.Where(Function(mapping) mapping.OPItems Is Nothing OrElse Not mapping.OPItems.Any)
+        Dim unmappedItems As List(Of StatementItem) = unmappedMappings.Select(Function(mapping) mapping.StatementItem).ToList
         If unmappedItems IsNot Nothing AndAlso unmappedItems.Any Then
             Dim logMessage As String = "Zahlungen, zu denen kein offener Posten ermittelt werden konnte:"
             Dim lines As StringBuilder = New StringBuilder
             For Each si As StatementItem In unmappedItems
                 ' PadLeft only aligns columns; longer values are not cut.
-                Dim line As String = "Rechnungs-Nr: " & si.OpenItemNumber.PadLeft(8) & " | Rechnungs-Datum: " & si.Date.ToString("dd.MM.yyyy").PadLeft(12) & " | Betrag: " & (si.Amount.ToString("###,###,##0.00") & " EUR").PadLeft(12) & " " & si.Description
+                Dim line As String = "Rechnungs-Nr: " & si.OpenItemNumber.PadLeft(8) & " | Rechnungs-Datum: " & si.Date.ToString(GlobalConstants.DateFormat).PadLeft(12) & " | Betrag: " & (si.Amount.ToString(GlobalConstants.AmountFormat) & " EUR").PadLeft(12) & " " & si.Description
                 lines.AppendLine(line)
             Next
             logMessage = logMessage & vbNewLine & vbNewLine & lines.ToString
@@ -467,7 +467,7 @@ Friend Class Session
                     End If
                     Dim FoundOpenPositions As Integer = 0
                     If openItemTable IsNot Nothing AndAlso openItemTable.Rows.Count > 0 Then FoundOpenPositions = openItemTable.Rows.Count
-                    Log.AddLogEntry(ErrorLogLevel.Information, "Abruf der offenen Posten für WJ " & fy.DateFrom.ToString("dd.MM.yyyy") & " - " & fy.DateTo.ToString("dd.MM.yyyy") & " bis " & fileInfo.PaymentDate.ToString("dd.MM.yyyy") & " (Stichtag)" & vbNewLine & "Anzahl der ausgelesenen offenen Posten: " & FoundOpenPositions.ToString)
+                    Log.AddLogEntry(ErrorLogLevel.Information, "Abruf der offenen Posten für WJ " & fy.DateFrom.ToString(GlobalConstants.DateFormat) & " - " & fy.DateTo.ToString(GlobalConstants.DateFormat) & " bis " & fileInfo.PaymentDate.ToString(GlobalConstants.DateFormat) & " (Stichtag)" & vbNewLine & "Anzahl der ausgelesenen offenen Posten: " & FoundOpenPositions.ToString)
                     If openItemTable IsNot Nothing AndAlso openItemTable.Rows.Count > 0 Then openItemRows.AddRange(openItemTable.Select(Function(i) i).ToList)
                 Next
                 ' An empty result is logged as information only; the failure entry follows
@@ -481,17 +481,17 @@ Friend Class Session
             If success Then
                 ' Rows are grouped by debtor account, first voucher number and voucher date
                 ' without time, so several rows of one invoice become one open item.
-                Dim openItemPartitioneBySessionRow = From drOP In openItemRows
+                Dim openItemGroups = From drOP In openItemRows
                                                      Group By OIAccount = drOP.OIAccount, VoucherNo1 = drOP.VoucherNo1, [Date] = drOP.VoucherDate.Date
                                                      Into grOP = Group
 
                 ' Groups with a blank voucher number are dropped because payments are matched
                 ' by that number.
-                Dim openItemPartitionedByVoucherNo = openItemPartitioneBySessionRow.Where(Function(opGroup) opGroup.VoucherNo1.Trim.Length > 0)
+                Dim openItemPartitionedByVoucherNo = openItemGroups.Where(Function(opGroup) opGroup.VoucherNo1.Trim.Length > 0)
 
 
-                For Each opGroupByVocherNo In openItemPartitionedByVoucherNo
-                    Dim openItemList As List(Of BriviVan.dtsEvnenex.tabEvnenexOpenItemsRow) = opGroupByVocherNo.grOP.Select(Function(i) i).ToList
+                For Each opGroupByVoucherNo In openItemPartitionedByVoucherNo
+                    Dim openItemList As List(Of BriviVan.dtsEvnenex.tabEvnenexOpenItemsRow) = opGroupByVoucherNo.grOP.Select(Function(i) i).ToList
                     ' Ordering by OI_ID makes Last the newest row, whose BalanceAmount is
                     ' compared below.
                     openItemList = openItemList.OrderBy(Function(i) i.OI_ID).ToList
@@ -501,7 +501,7 @@ Friend Class Session
                     ' and 50.00 with a last balance of 150.00 the item is 150.00; add a part
                     ' payment of -30.00 with balance 120.00 and the group is skipped.
                     If sumValueOpenItems > 0 AndAlso sumValueOpenItems = openItemList.Last.BalanceAmount Then
-                        Dim nop As OPItem = New OPItem(opGroupByVocherNo.OIAccount, opGroupByVocherNo.VoucherNo1, opGroupByVocherNo.Date, sumValueOpenItems)
+                        Dim nop As OPItem = New OPItem(opGroupByVoucherNo.OIAccount, opGroupByVoucherNo.VoucherNo1, opGroupByVoucherNo.Date, sumValueOpenItems)
                         opItems.Add(nop)
                     End If
                 Next
@@ -548,7 +548,7 @@ Friend Class Session
         Dim overPaid As List(Of String) = New List(Of String)
         Dim unmatched As List(Of String) = New List(Of String)
         Dim failed As List(Of String) = New List(Of String)
-        Log.AddLogEntry(ErrorLogLevel.Information, "Die Verbuchung erfolgt unter der Abrechnungs-Nr. '" & fileInfo.SettlementNo & "', Buchungsdatum (Wertstellung): " & fileInfo.PaymentDate.ToString("dd.MM.yyyy"))
+        Log.AddLogEntry(ErrorLogLevel.Information, "Die Verbuchung erfolgt unter der Abrechnungs-Nr. '" & fileInfo.SettlementNo & "', Buchungsdatum (Wertstellung): " & fileInfo.PaymentDate.ToString(GlobalConstants.DateFormat))
 
         For Each curItem As MapItem In mapInfo.Mappings
             Dim mappingSuccess As Boolean = False
@@ -594,7 +594,7 @@ Friend Class Session
                         If curItem.DifferenceAmount > 0 Then
                             differenceArt = "Unterzahlung: "
                         End If
-                        Dim msg As String = "Rechnungs-Nr: " & curItem.OPItems(0).DocNumber.PadLeft(8) & " | Rechnungs-Datum: " & curItem.OPItems(0).DocDate.Date.ToString("dd.MM.yyyy").PadLeft(12) & " | Betrag: " & (curItem.OPItems(0).Balance.ToString("###,###,##0.00") & " EUR").PadLeft(12) & " | Zahlbetrag: " & (curItem.StatementItem.Amount.ToString("###,###,##0.00") & " EUR").PadLeft(12) & " | " & differenceArt & (curItem.DifferenceAmount.ToString("###,###,##0.00") & " EUR").PadLeft(12)
+                        Dim msg As String = "Rechnungs-Nr: " & curItem.OPItems(0).DocNumber.PadLeft(8) & " | Rechnungs-Datum: " & curItem.OPItems(0).DocDate.Date.ToString(GlobalConstants.DateFormat).PadLeft(12) & " | Betrag: " & (curItem.OPItems(0).Balance.ToString(GlobalConstants.AmountFormat) & " EUR").PadLeft(12) & " | Zahlbetrag: " & (curItem.StatementItem.Amount.ToString(GlobalConstants.AmountFormat) & " EUR").PadLeft(12) & " | " & differenceArt & (curItem.DifferenceAmount.ToString(GlobalConstants.AmountFormat) & " EUR").PadLeft(12)
                         overPaid.Add(msg)
                     End If
                 End If
@@ -619,7 +619,7 @@ Friend Class Session
                 End With
                 accountingRecords.Add(debtorRecord)
                 mappingSuccess = True
-                Dim msg As String = "Rechnungs-Nr: " & curItem.StatementItem.OpenItemNumber.PadLeft(8) & " | Rechnungs-Datum: " & curItem.StatementItem.Date.ToString("dd.MM.yyyy").PadLeft(12) & " | Betrag: " & (curItem.StatementItem.Amount.ToString("###,###,##0.00") & " EUR").PadLeft(12)
+                Dim msg As String = "Rechnungs-Nr: " & curItem.StatementItem.OpenItemNumber.PadLeft(8) & " | Rechnungs-Datum: " & curItem.StatementItem.Date.ToString(GlobalConstants.DateFormat).PadLeft(12) & " | Betrag: " & (curItem.StatementItem.Amount.ToString(GlobalConstants.AmountFormat) & " EUR").PadLeft(12)
                 unmatched.Add(msg)
             End If
             If Not mappingSuccess Then
@@ -633,7 +633,7 @@ Friend Class Session
         End If
 
         If overPaid.Any Then
-            Dim msg As String = "Bei folgenden Belegen wurde die maximal zulässige Abweichung von " & fileInfo.MaxOpenItemDifferenceAmount.ToString("###,###,##0.00") & " EUR zwischen OP- und Zahlungsbetrag überschritten:"
+            Dim msg As String = "Bei folgenden Belegen wurde die maximal zulässige Abweichung von " & fileInfo.MaxOpenItemDifferenceAmount.ToString(GlobalConstants.AmountFormat) & " EUR zwischen OP- und Zahlungsbetrag überschritten:"
             Log.AddLogEntry(ErrorLogLevel.Information, msg)
             Log.AddLogEntry(ErrorLogLevel.Information, String.Join(vbNewLine, overPaid))
         End If
@@ -649,9 +649,9 @@ Friend Class Session
             Dim mtaFullFileName As String = IO.Path.Combine(MandateSettings.MandateSettingsRow.ExportPath, mtaFileName)
             Dim clearanceBalance As Decimal = 0
             Dim mtaWriter As BriviVan.MTAWriter = New BriviVan.MTAWriter(MandateSettings.MandateSettingsRow.MandateNo, Nothing)
-            Dim works As BriviVan.dtsEvnenex.tabBookingsDataTable = New BriviVan.dtsEvnenex.tabBookingsDataTable
+            Dim bookings As BriviVan.dtsEvnenex.tabBookingsDataTable = New BriviVan.dtsEvnenex.tabBookingsDataTable
             For Each wi As AccountingRecord In accountingRecords
-                Dim row As BriviVan.dtsEvnenex.tabBookingsRow = works.NewtabBookingsRow
+                Dim row As BriviVan.dtsEvnenex.tabBookingsRow = bookings.NewtabBookingsRow
                 With row
                     ' The writer takes unsigned amounts: a positive amount becomes debit "S",
                     ' a negative one credit "H".
@@ -672,7 +672,7 @@ Friend Class Session
                     .CostCenter = 0
                     .CostCircle = 0
                 End With
-                works.AddtabBookingsRow(row)
+                bookings.AddtabBookingsRow(row)
                 row.AcceptChanges()
                 ' Only records touching the settlement account count here, so discount and
                 ' overpayment bookings between debtor and discount account do not change the
@@ -687,13 +687,13 @@ Friend Class Session
             Next
             ' Month and year come from the first record. Every record carries
             ' fileInfo.PaymentDate, and Convert calls this only with a non-empty list.
-            Dim writeResult As BriviVan.MTAWriter.MTAWriteResult = mtaWriter.WriteMTAFiles(MandateSettings.MandateSettingsRow.ExportPath, False, accountingRecords.Item(0).Date.Month, accountingRecords.Item(0).Date.Year, works, Nothing, False)
+            Dim writeResult As BriviVan.MTAWriter.MTAWriteResult = mtaWriter.WriteMTAFiles(MandateSettings.MandateSettingsRow.ExportPath, False, accountingRecords.Item(0).Date.Month, accountingRecords.Item(0).Date.Year, bookings, Nothing, False)
             ' The writer's own file is copied to "Buchung_" plus the advice file name in the
             ' export path, replacing an existing file of that name, and then removed.
             IO.File.Copy(writeResult.BookingsMTAFileName, mtaFullFileName, True)
             IO.File.Delete(writeResult.BookingsMTAFileName)
             Dim logLevel As ErrorLogLevel = ErrorLogLevel.Information
-            Dim logMessage As String = "Die Buchungsdatei für Addison:Akte wurde im Verzeichnis '" & MandateSettings.MandateSettingsRow.ExportPath & "' bereitgestellt:" & vbNewLine & mtaFileName & vbNewLine & "Es wurden " & writeResult.BookingsWritten.ToString & " Buchungen erzeugt." & vbNewLine & "Der Saldo des Verrechnungskonto beträgt " & clearanceBalance.ToString("###,###,##0.00") & " EUR"
+            Dim logMessage As String = "Die Buchungsdatei für Addison:Akte wurde im Verzeichnis '" & MandateSettings.MandateSettingsRow.ExportPath & "' bereitgestellt:" & vbNewLine & mtaFileName & vbNewLine & "Es wurden " & writeResult.BookingsWritten.ToString & " Buchungen erzeugt." & vbNewLine & "Der Saldo des Verrechnungskonto beträgt " & clearanceBalance.ToString(GlobalConstants.AmountFormat) & " EUR"
             ' The balance must equal the sum of the single payments taken in GetStatement; any
             ' gap means part of the advice was not booked and is logged as a failure.
             If fileInfo.RealTotalAmount = clearanceBalance Then
@@ -751,7 +751,7 @@ Friend Class Session
         ' file.
         With ds.tabDataBaseVersion
             .Clear()
-            .AddtabDataBaseVersionRow("23.12.1")
+            .AddtabDataBaseVersionRow(GlobalConstants.RequiredDataBaseVersion)
             .AcceptChanges()
         End With
     End Sub
@@ -794,7 +794,7 @@ Friend Class Session
 
     Friend Function Validate(ByVal level As ValidationLevels) As Base.ValidateResult
         Dim result As Base.ValidateResult = New Base.ValidateResult
-        result.MessageID = -1
+        result.MessageID = GlobalConstants.MessageIDNone
         result.InvalidFieldName = ""
         result.LogicObject = Nothing
         ' Only the Convert level checks anything; other levels return the empty result with
@@ -803,7 +803,7 @@ Friend Class Session
             result = MandateSettings.Validate(level)
             ' MessageID -1 means valid; partner settings are checked only when the mandate
             ' settings passed, so the first problem found is returned.
-            If result.MessageID = -1 Then result = AssistancePartnerSettings.Validate(level)
+            If result.MessageID = GlobalConstants.MessageIDNone Then result = AssistancePartnerSettings.Validate(level)
         End If
         Return result
     End Function

@@ -77,7 +77,7 @@ Friend Class dlgPaymentDate
 
         Dim d As Date
         Dim msgNo As Integer
-        Dim muster(-1) As String
+        Dim msgParams(-1) As String
         Dim s As String
 
         s = TextBoxPaymentDate.Text.Trim
@@ -86,7 +86,7 @@ Friend Class dlgPaymentDate
         msgNo = 271
         If s.Length > 0 Then
             If DateTime.TryParse(TextBoxPaymentDate.Text, d) Then
-                msgNo = -1
+                msgNo = GlobalConstants.MessageIDNone
                 ' Any time typed with the date is discarded, so PaymentDate is always midnight.
                 _PaymentDate = d.Date
             End If
@@ -95,7 +95,7 @@ Friend Class dlgPaymentDate
         If SettlementNoRequired Then
             ' The advice number is checked only once the date is valid, so just one message shows
             ' and the date error wins.
-            If msgNo = -1 Then
+            If msgNo = GlobalConstants.MessageIDNone Then
                 s = TextBoxSettlementNr.Text.Trim
                 If s.Length = 0 Then
                     msgNo = 328
@@ -106,8 +106,8 @@ Friend Class dlgPaymentDate
             End If
         End If
 
-        If msgNo <> -1 Then
-            Messenger.Message(msgNo).Show(muster)
+        If msgNo <> GlobalConstants.MessageIDNone Then
+            Messenger.Message(msgNo).Show(msgParams)
             ' Leaving without setting DialogResult keeps the dialog open for correction.
             Exit Sub
         End If

@@ -66,7 +66,7 @@ Public Class frmAssistancePartnerSettings
             .Clear()
             ' OnPropertyChanged writes the amount back on every keystroke. A null value shows as
             ' 0, and 1234.5 shows as 1,234.50 with the current culture's separators.
-            .Add("Text", Me.AssistancePartnerSettings.AssistancePartnerSettingsRow, "MaxOpenItemDifferenceAmount", True, DataSourceUpdateMode.OnPropertyChanged, 0, "###,###,##0.00")
+            .Add("Text", Me.AssistancePartnerSettings.AssistancePartnerSettingsRow, "MaxOpenItemDifferenceAmount", True, DataSourceUpdateMode.OnPropertyChanged, 0, GlobalConstants.AmountFormat)
         End With
     End Sub
 
@@ -178,7 +178,7 @@ Public Class frmAssistancePartnerSettings
         If sender Is Nothing Then
         Else
             If TypeOf sender Is Control Then 'Label z.B.
-                If Me.AssistancePartnerSettings.Validate(CType(sender, Control), Me.ErrorProvider, True).MessageID = -1 Then 'Gültiger Wert
+                If Me.AssistancePartnerSettings.Validate(CType(sender, Control), Me.ErrorProvider, True).MessageID = GlobalConstants.MessageIDNone Then 'Gültiger Wert
                 Else
                     isValid = False
                 End If

@@ -82,7 +82,7 @@ Friend Class frmGeneralSettings
     Private Sub ButtonTestSQLConnection_Click(sender As Object, e As EventArgs) Handles ButtonTestSQLConnection.Click
         ' A MessageID of -1 means valid. The connection is only tested when the whole object
         ' passes Edit-level validation.
-        If _GeneralSettings.Validate(ValidationLevels.Edit).MessageID <> -1 Then
+        If _GeneralSettings.Validate(ValidationLevels.Edit).MessageID <> GlobalConstants.MessageIDNone Then
             _Messenger.Message(322).Show()
         Else
             Try
@@ -109,7 +109,7 @@ Friend Class frmGeneralSettings
 
         Dim validation As Base.ValidateResult = _GeneralSettings.Validate(CType(sender, System.Windows.Forms.TextBox), _ErrorProvider, True)
 
-        If (validation.MessageID <> -1) Then
+        If (validation.MessageID <> GlobalConstants.MessageIDNone) Then
             _Messenger.Message(validation.MessageID).Show(validation.MsgParams)
             ' Cancelling keeps focus in the invalid field until it passes or the dialog is
             ' cancelled.
@@ -134,7 +134,7 @@ Friend Class frmGeneralSettings
     End Sub
 
     Private Function SetErrors(ByVal controls As Control.ControlCollection) As Integer
-        Dim error_MessageID As Integer = -1
+        Dim error_MessageID As Integer = GlobalConstants.MessageIDNone
         Dim isValid As Boolean = True
 
         If _DoValidateEvents = False Then isValid = False
@@ -148,7 +148,7 @@ Friend Class frmGeneralSettings
             For Each c As Control In controls
                 Dim elementError_MessageID As Integer = IsFormValid(False, c)
 
-                If elementError_MessageID <> -1 Then
+                If elementError_MessageID <> GlobalConstants.MessageIDNone Then
                     error_MessageID = elementError_MessageID
                 End If
 
@@ -165,7 +165,7 @@ Friend Class frmGeneralSettings
     ''' whole-object check runs only after the field check passes.
     ''' </summary>
     Private Function IsFormValid(ByVal showMsg As Boolean, ByVal control As Control) As Integer
-        Dim error_MessageID As Integer = -1
+        Dim error_MessageID As Integer = GlobalConstants.MessageIDNone
         Dim isValid As Boolean = True
 
         If _DoValidateEvents = False Then
@@ -180,7 +180,7 @@ Friend Class frmGeneralSettings
 
         If isValid = True Then
             error_MessageID = _GeneralSettings.Validate(control, _ErrorProvider, showMsg).MessageID
-            If error_MessageID <> -1 Then
+            If error_MessageID <> GlobalConstants.MessageIDNone Then
                 isValid = False
             End If
         End If

@@ -129,7 +129,7 @@ Public Class frmMain
 					Else
 						' With zero or several mandates no mandate is opened; on a newly created
 						' database without mandates ShowMandate starts adding one instead.
-						ShowMandate(-1)
+						ShowMandate(GlobalConstants.MandateIDNone)
 					End If
 				End If
 
@@ -248,7 +248,7 @@ Public Class frmMain
 		If valid Then
 			validationResult = _Session.Validate(ValidationLevels.Convert)
 
-			If validationResult.MessageID <> -1 Then
+			If validationResult.MessageID <> GlobalConstants.MessageIDNone Then
 				valid = False
 				_Messenger.Message(validationResult.MessageID).Show(validationResult.MsgParams)
 
@@ -558,7 +558,7 @@ Public Class frmMain
 			_Session = _Base.Session
 
 			LoadMandateCombobox()
-			ShowMandate(-1)
+			ShowMandate(GlobalConstants.MandateIDNone)
 
 			GC.Collect()
 
@@ -674,7 +674,7 @@ Public Class frmMain
 	Private Sub _MandateInnerCbx_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _MandateInnerCbx.SelectionChangeCommitted
 
 		Dim doShowMandate As Boolean = True
-		Dim mandateIDToShow As Integer = -1
+		Dim mandateIDToShow As Integer = GlobalConstants.MandateIDNone
 
 		If _FormIsClosing Then
 			doShowMandate = False
@@ -741,7 +741,7 @@ Public Class frmMain
 		End If
 
 		If _Session IsNot Nothing AndAlso
-		 _Session.MandateID <> -1 Then
+		 _Session.MandateID <> GlobalConstants.MandateIDNone Then
 
 			ToolStripButtonDeleteMandante.Enabled = True
 
@@ -775,7 +775,7 @@ Public Class frmMain
 
 		If Not result Then
 			_MandateInnerCbx.SelectedItem = Nothing
-			_MandateInnerCbx.SelectedValue = -1
+			_MandateInnerCbx.SelectedValue = GlobalConstants.MandateIDNone
 		End If
 
 		Return result
@@ -863,7 +863,7 @@ Public Class frmMain
 
 		_DoMandateCbxEvents = False
 
-		Dim oldMandateID As Integer = -1
+		Dim oldMandateID As Integer = GlobalConstants.MandateIDNone
 
 		' A newly created database without mandates gets its first mandate at once; the selection
 		' below needs the tree that AddMandate builds. When the add fails there is no session, and
@@ -880,7 +880,7 @@ Public Class frmMain
 
 		' -1 means no mandate: the tree is built for the current session and the empty form is
 		' shown.
-		If doShowMandate AndAlso mandateID = -1 Then
+		If doShowMandate AndAlso mandateID = GlobalConstants.MandateIDNone Then
 			doShowMandate = False
 			UnloadPanel()
 			_MainTreeview.Build(_Session)
@@ -977,12 +977,12 @@ Public Class frmMain
 		Dim _PasswordForm As New dlgGetPassword()
 		_PasswordForm.Prompt = "Passwort Imperatormodus:"
 
-		Dim interation As Boolean = True
+		Dim iteration As Boolean = True
 
 		' Repeats on a wrong password until it matches or the dialog is cancelled.
-		While interation
+		While iteration
 
-			interation = False
+			iteration = False
 
 			_PasswordForm.ShowDialog()
 
@@ -990,7 +990,7 @@ Public Class frmMain
 				' Under Option Compare Text this comparison ignores letter case.
 				If _PasswordForm.Password <> _Base.ImperatorPassword Then
 					MsgBox("Passwort ungültig!", MsgBoxStyle.Exclamation, "Hinweis")
-					interation = True
+					iteration = True
 				Else
 					_Base.OnImperatorModusActivated()
 					Dim internalFunctionsForm As New frmInternalFunctions(_Base)

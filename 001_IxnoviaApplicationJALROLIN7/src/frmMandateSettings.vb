@@ -235,7 +235,7 @@ Friend Class frmMandateSettings
                 Dim rValue As Base.ValidateResult = Me._MandateSettings.Validate(ctrl, Me._ErrorProvider, True)
 
                 ' Any MessageID other than -1 counts as a failed field.
-                If (rValue.MessageID <> -1) Then
+                If (rValue.MessageID <> GlobalConstants.MessageIDNone) Then
 
                     isValid = False
 
